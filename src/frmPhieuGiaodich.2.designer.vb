@@ -1,0 +1,59 @@
+Partial Class frmPhieuGiaodich
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents lblNgaylaphoi As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTenKH As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMaKH As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblKhachhang As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtSophieuhoi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblSophieuhoi As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dNgaylaphoi As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmdMoi As System.Windows.Forms.Button
+    Friend WithEvents cmdThoat As System.Windows.Forms.Button
+    Friend WithEvents cmdIn As System.Windows.Forms.Button
+    Friend WithEvents cmdSua As System.Windows.Forms.Button
+    Friend WithEvents cmdXoa As System.Windows.Forms.Button
+    Friend WithEvents cmdBoqua As System.Windows.Forms.Button
+    Friend WithEvents cmdLuu As System.Windows.Forms.Button
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents dDenngay As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblDenngay As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dTungay As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblTungay As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents gv1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents chkNgayHT As System.Windows.Forms.CheckBox
+    Friend WithEvents gv2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtTragoc As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtLaisuat As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNogocHoi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblTragoc As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLaisuat As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNogocHoi As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdXem As System.Windows.Forms.Button
+    Friend WithEvents lblKhachHangT As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMakhT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTenKHT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSophieu As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblSophieu As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dNgayLap As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblNgaylap As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dNgaytinh As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblNolai As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNgaytinh As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtNolai As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTralai As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblTralai As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNolaihoi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblNolaihoi As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dNgaytinhlaiLansau As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblNgaytinhlaiLansau As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkTatToan As System.Windows.Forms.CheckBox
+    Friend WithEvents lblNogoc As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtNoGoc As DevExpress.XtraEditors.TextEdit
+
+End Class
