@@ -136,7 +136,7 @@ Public Class frmMain
             Dim kn As New ClassKetnoi
             ' The log row is only written after the backup command succeeds. A failed backup jumps
             ' to Catch and leaves no entry.
-            Dim chuoinhatky As String = "insert into tbl_nhatky values('" & DateAndTime.Now.ToString("MM/dd/yyyy hh:mm:ss") & "',N'Sao lưu dữ liệu mặc định',N'" & Replace(ts_pathsaoluu, "'", "''") & "')"
+            Dim chuoinhatky As String = "insert into tbl_nhatky values('" & DateAndTime.Now.ToString("MM/dd/yyyy HH:mm:ss") & "',N'Sao lưu dữ liệu mặc định',N'" & Replace(ts_pathsaoluu, "'", "''") & "')"
             kn.ExeCuteNonquery(chuoinhatky)
             frmFlash.Close()
             Application.DoEvents()

@@ -366,7 +366,7 @@ Partial Public Class frmPhieuGiaodich
     Private Function LoadNolaiS(ByVal sophieu As String) As Double
         Dim ketnoi As New ClassKetnoi
         Dim cnn As SqlDataReader
-        Dim st As String = "select top 1 nolai from tbl_giaodichtienhoi where ngaylap<'" & ketnoi.FortmatNgayMMDDYYHHMMSS(CDate(dNgayLap.EditValue)) & "' order by ngaylap DESC"
+        Dim st As String = "select top 1 nolai from tbl_giaodichtienhoi where sophieuhoi=N'" & sophieu.Replace("'", "''") & "' and ngaylap<'" & ketnoi.FortmatNgayMMDDYYHHMMSS(CDate(dNgayLap.EditValue)) & "' order by ngaylap DESC"
         cnn = ketnoi.ExeCuteReader(st)
         If cnn.Read Then
             LoadNolaiS = cnn.GetValue(0)

@@ -1,7 +1,7 @@
 Partial Public Class frmPhieubanhang
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim a As Integer
         ' When cmdUpdate has switched to edit mode, this button's caption is "Lưu" and it saves
         ' the edited line. Otherwise it deletes the selected line.
@@ -73,7 +73,7 @@ Partial Public Class frmPhieubanhang
 
 
     End Sub
-    Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click
 
         If cmdUpdate.Text = "Sửa" Then
             If txtMaMH.Text = "" Then

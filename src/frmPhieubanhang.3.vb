@@ -1,7 +1,7 @@
 Partial Public Class frmPhieubanhang
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdLuu_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdLuu_Click(sender As System.Object, e As System.EventArgs) Handles cmdLuu.Click
         If TextRong() = True Then
             Exit Sub
         End If
@@ -27,9 +27,9 @@ Partial Public Class frmPhieubanhang
         Else
             trangthai = 1
         End If
-        ' The log text opens a bracket here. The item list is appended inside it, and the new-slip
-        ' branch closes it.
-        strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & FormatNumber(tongtien, 0) & "; Nợ củ: " & FormatNumber(nocu, 0) & ": Đã trả: " & FormatNumber(datra, 0) & "; Còn nợ" & FormatNumber(conno, 0) & "; Khách hàng: " & txtTenKH.Text & "; Trạng thái: " & trangthai & " [ "
+        ' The log text opens a bracket here. The item list is appended inside it, and both branches
+        ' close it.
+        strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & FormatNumber(tongtien, 0) & "; Nợ củ: " & FormatNumber(nocu, 0) & "; Đã trả: " & FormatNumber(datra, 0) & "; Còn nợ: " & FormatNumber(conno, 0) & "; Khách hàng: " & txtTenKH.Text & "; Trạng thái: " & trangthai & " [ "
         If moi = True Then
             Dim dr1, dr2, dr3 As SqlClient.SqlDataReader
             ' New slips only: any existing debt slip for this customer dated at or after the
@@ -169,6 +169,7 @@ Partial Public Class frmPhieubanhang
                 clsketnoi.ExeCuteNonquery(strsql)
                 strcapnhatmoi &= " Mã MH: " & mats & "; Số lượng: " & soluon & "; Đơn giá: " & dongia & "; Thành tiền: " & tongtien
             Next
+            strcapnhatmoi &= " ]"
             strsql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Cập nhật thông tin phiếu bán hàng/trả hàng',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
             clsketnoi.ExeCuteNonquery(strsql)
             LoadPhieu()
@@ -187,7 +188,7 @@ Partial Public Class frmPhieubanhang
     ''' Cancel restores the fields from the slip at indext in GridView1, discarding any unsaved
     ''' edits.
     ''' </summary>
-    Private Sub cmdBoqua_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdBoqua_Click(sender As System.Object, e As System.EventArgs) Handles cmdBoqua.Click
         MoButtonCT(False, False, False)
         cmdAdd.Text = "Thêm"
         cmdDelete.Text = "Xóa"

@@ -2,7 +2,7 @@ Imports DevExpress.XtraBars
 Partial Public Class frmPhieubanhang
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdIn_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdIn_Click(sender As System.Object, e As System.EventArgs) Handles cmdIn.Click
         If txtSophieu.Text = "" Then
             MsgBox("Chưa chọn phiếu cần in", MsgBoxStyle.OkOnly)
             Exit Sub
@@ -66,7 +66,6 @@ Partial Public Class frmPhieubanhang
         sqlDataSource1.Queries.Add(customSqlQuery1)
 
         rp.DataSource = sqlDataSource1
-        rp.FilterString = GridView1.FilterPanelText
         ' This must equal the query's Name set above, or the report finds no rows to bind to.
         rp.DataMember = "CustomSqlQuery"
         ' The document is built here, before the viewer gets it, so the viewer shows finished
@@ -82,15 +81,15 @@ Partial Public Class frmPhieubanhang
         Application.DoEvents()
     End Sub
 
-    Private Sub cmdThoat_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdThoat_Click(sender As System.Object, e As System.EventArgs) Handles cmdThoat.Click
         Me.Close()
     End Sub
 
-    Private Sub cmdXem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdXem_Click(sender As System.Object, e As System.EventArgs) Handles cmdXem.Click
         LoadPhieu()
     End Sub
 
-    Private Sub chkNgayHT_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkNgayHT_CheckedChanged(sender As Object, e As EventArgs) Handles chkNgayHT.CheckedChanged
         ' Ticking "today" disables and clears both date boxes. Unticking restores the
         ' month-to-date range below.
         If chkNgayHT.Checked Then
@@ -109,7 +108,7 @@ Partial Public Class frmPhieubanhang
         End If
     End Sub
 
-    Private Sub cmdInDS_Click(sender As Object, e As EventArgs)
+    Private Sub cmdInDS_Click(sender As Object, e As EventArgs) Handles cmdInDS.Click
         If GridView1.RowCount <= 0 Then
             MsgBox("Không có dữ liệu cần in", MsgBoxStyle.OkOnly)
             Exit Sub
@@ -137,6 +136,7 @@ Partial Public Class frmPhieubanhang
                     ' A start date after the end date is refused before any query runs, and focus
                     ' goes back to the start date.
                     If dTungay.EditValue > dDenngay.EditValue Then
+                        frmFlash.Close()
                         MsgBox("Từ ngày đến ngày không hợp lệ", MsgBoxStyle.OkOnly)
                         dTungay.Focus()
                         Exit Sub
@@ -155,6 +155,7 @@ Partial Public Class frmPhieubanhang
                     TieuDe = "Tất cả ngày"
                 Else
                     If dTungay.EditValue > dDenngay.EditValue Then
+                        frmFlash.Close()
                         MsgBox("Từ ngày đến ngày không hợp lệ", MsgBoxStyle.OkOnly)
                         dTungay.Focus()
                         Exit Sub
@@ -202,7 +203,7 @@ Partial Public Class frmPhieubanhang
         Application.DoEvents()
     End Sub
 
-    Private Sub cobHTTT_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cobHTTT_LostFocus(sender As Object, e As EventArgs) Handles cobHTTT.LostFocus
         If rdoTrahang.Checked Then
             ' Index 0 is the credit (công nợ) payment type. A return slip may not use it, so it is
             ' moved to index 1 and the debt is recalculated below either way.
@@ -217,26 +218,26 @@ Partial Public Class frmPhieubanhang
         Tinhno()
     End Sub
 
-    Private Sub rdoBanhang_Click(sender As Object, e As EventArgs)
+    Private Sub rdoBanhang_Click(sender As Object, e As EventArgs) Handles rdoBanhang.Click
         ' A sale starts on index 0 (credit) and a return on index 1. The rule in cobHTTT_LostFocus
         ' keeps a return off index 0.
         cobHTTT.SelectedIndex = 0
         Tinhno()
     End Sub
 
-    Private Sub rdoTrahang_Click(sender As Object, e As EventArgs)
+    Private Sub rdoTrahang_Click(sender As Object, e As EventArgs) Handles rdoTrahang.Click
         cobHTTT.SelectedIndex = 1
         Tinhno()
     End Sub
 
-    Private Sub rdoBanhang_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub rdoBanhang_KeyDown(sender As Object, e As KeyEventArgs) Handles rdoBanhang.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter on either slip type moves straight to the slip number box.
             txtSophieu.Focus()
         End If
     End Sub
 
-    Private Sub rdoTrahang_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub rdoTrahang_KeyDown(sender As Object, e As KeyEventArgs) Handles rdoTrahang.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtSophieu.Focus()
         End If

@@ -1,0 +1,3 @@
+Public Class frmIn
+
+End Class
