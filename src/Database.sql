@@ -48,8 +48,7 @@ GO
 CREATE TABLE dbo.tbl_phieutangpham (
     sophieu nvarchar(50) NOT NULL PRIMARY KEY,
     ngaylap datetime NOT NULL,
-    makh nvarchar(50) NOT NULL,
-    ghichu nvarchar(500) NULL
+    makh nvarchar(50) NOT NULL
 )
 GO
 CREATE TABLE dbo.tbl_cttangpham (

@@ -4,21 +4,25 @@ Imports DevExpress.XtraGrid.Views.Base
 
 ''' <summary>
 ''' Receipts of money a customer pays on their debt. Each receipt has a matching tbl_congnoban row
-''' (no new debt, no deduction) dated as the receipt, so the debt statement shows it. Only the
-''' customer's latest debt row can be edited or deleted.
+''' (no new debt, no deduction) dated as the receipt, so the debt statement shows it. A receipt
+''' can be edited or deleted only while no later debt row of its customer exists.
 ''' </summary>
 Public Class frmPhieuthuNo
-    Dim moi, sua As Boolean
+    Dim moi As Boolean
     Dim indext As Integer
     Dim strcapnhatmoi As String
     ' The receipt's date before an edit: its debt row is found by it.
     Dim ngaysua As Date
 
-    ''' <summary>Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects.</summary>
+    ''' <summary>
+    ''' Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects. The
+    ''' values go as text: dates as the program writes them (MM/dd/yyyy HH:mm:ss), numbers plain.
+    ''' </summary>
     Private Function ChaySql(ByVal sql As String, ByVal ParamArray p() As Object) As DataTable
+        Dim kn As New ClassKetnoi
         Dim da As New SqlDataAdapter(sql, connectstring)
         For i As Integer = 0 To p.Length - 1
-            da.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+            da.SelectCommand.Parameters.AddWithValue("@p" & i, If(TypeOf p(i) Is Date, kn.FortmatNgayMMDDYYHHMMSS(p(i)), Convert.ToString(p(i), Globalization.CultureInfo.InvariantCulture)))
         Next
         ChaySql = New DataTable("tbl_phieuthu")
         da.Fill(ChaySql)
@@ -43,17 +47,17 @@ Public Class frmPhieuthuNo
         cmdIn.Enabled = i
     End Sub
 
-    ''' <summary>Shows the receipt at row indext of the list, or clears the fields when there is none.</summary>
-    Private Sub HienPhieu()
-        If indext >= 0 And indext < GridView1.RowCount Then
-            txtSophieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
-            dNgaylap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
-            txtMaKH.Text = GridView1.GetRowCellValue(indext, "Mã KH")
-            txtTenKH.Text = GridView1.GetRowCellValue(indext, "Khách hàng")
-            txtNocu.EditValue = GridView1.GetRowCellValue(indext, "Nợ cũ")
-            txtDatra.EditValue = GridView1.GetRowCellValue(indext, "Đã trả")
-            txtConno.EditValue = GridView1.GetRowCellValue(indext, "Còn nợ")
-            txtGhichu.Text = GridView1.GetRowCellValue(indext, "Ghi chú") & ""
+    ''' <summary>Shows the receipt at row i of the list, or clears the fields when there is none.</summary>
+    Private Sub HienPhieu(ByVal i As Integer)
+        If i >= 0 And i < GridView1.RowCount Then
+            txtSophieu.Text = GridView1.GetRowCellValue(i, "Số phiếu")
+            dNgaylap.EditValue = GridView1.GetRowCellValue(i, "Ngày lập")
+            txtMaKH.Text = GridView1.GetRowCellValue(i, "Mã KH")
+            txtTenKH.Text = GridView1.GetRowCellValue(i, "Khách hàng")
+            txtNocu.EditValue = GridView1.GetRowCellValue(i, "Nợ cũ")
+            txtDatra.EditValue = GridView1.GetRowCellValue(i, "Đã trả")
+            txtConno.EditValue = GridView1.GetRowCellValue(i, "Còn nợ")
+            txtGhichu.Text = GridView1.GetRowCellValue(i, "Ghi chú") & ""
             MoButton(True, False, False, True, True, True)
         Else
             txtSophieu.Text = ""
@@ -68,7 +72,7 @@ Public Class frmPhieuthuNo
     End Sub
 
     Private Sub LoadPhieu()
-        Dim Query As String = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.nocu AS [Nợ cũ], p.datra AS [Đã trả], p.conno AS [Còn nợ], p.ghichu AS [Ghi chú] FROM dbo.tbl_phieuthu AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh WHERE p.makh LIKE @p0"
+        Dim Query As String = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.nocu AS [Nợ cũ], p.datra AS [Đã trả], p.conno AS [Còn nợ], p.ghichu AS [Ghi chú] FROM dbo.tbl_phieuthu AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh WHERE (@p0 = N'' OR p.makh = @p0)"
         ' The range runs from the start of the first day to the end of the last one; empty boxes list all days.
         If dTungay.Text <> "" And dDenngay.Text <> "" Then
             If dTungay.EditValue > dDenngay.EditValue Then
@@ -78,7 +82,7 @@ Public Class frmPhieuthuNo
             End If
             Query &= " AND p.ngaylap >= @p1 AND p.ngaylap < @p2"
         End If
-        Dim dt_table As DataTable = ChaySql(Query & " ORDER BY [Ngày lập] DESC", If(txtMakhT.Text = "", "%", txtMakhT.Text), If(dTungay.EditValue, Now.Date), DateAdd(DateInterval.Day, 1, If(dDenngay.EditValue, Now.Date)))
+        Dim dt_table As DataTable = ChaySql(Query & " ORDER BY [Ngày lập] DESC", txtMakhT.Text, If(dTungay.EditValue, Now.Date), DateAdd(DateInterval.Day, 1, If(dDenngay.EditValue, Now.Date)))
         gv1.DataSource = New DataView(dt_table)
         GridView1.Columns(1).DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         GridView1.Columns(1).DisplayFormat.FormatType = FormatType.Custom
@@ -89,9 +93,9 @@ Public Class frmPhieuthuNo
         GridView1.Columns(5).SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         GridView1.Columns(5).SummaryItem.DisplayFormat = "{0:n0}"
         GridView1.BestFitColumns()
-        If indext < 0 Or indext >= GridView1.RowCount Then indext = 0
-        GridView1.FocusedRowHandle = indext
-        HienPhieu()
+        indext = 0
+        GridView1.FocusedRowHandle = 0
+        HienPhieu(0)
     End Sub
 
     Private Sub frmPhieuthuNo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -103,7 +107,7 @@ Public Class frmPhieuthuNo
     Private Sub GridView1_FocusedRowChanged(ByVal sender As Object, ByVal e As FocusedRowChangedEventArgs) Handles GridView1.FocusedRowChanged
         If GridView1.FocusedRowHandle >= 0 And cmdMoi.Enabled = True Then
             indext = GridView1.FocusedRowHandle
-            HienPhieu()
+            HienPhieu(indext)
         End If
     End Sub
 
@@ -149,9 +153,7 @@ Public Class frmPhieuthuNo
 
     ''' <summary>A changed code drops the name shown for the old one.</summary>
     Private Sub txtMaKH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaKH.TextChanged, txtMakhT.TextChanged
-        If sender.Focused Or sender.Text = "" Then
-            If sender Is txtMaKH Then txtTenKH.Text = "" Else txtTenKHT.Text = ""
-        End If
+        If sender Is txtMaKH Then txtTenKH.Text = "" Else txtTenKHT.Text = ""
     End Sub
 
     Private Sub txtDatra_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDatra.EditValueChanged
@@ -161,10 +163,7 @@ Public Class frmPhieuthuNo
     Private Sub cmdMoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMoi.Click
         Dim ketnoi As New ClassKetnoi
         moi = True
-        sua = False
-        HienPhieu()
-        indext = -1
-        HienPhieu()
+        HienPhieu(-1)
         txtSophieu.Text = ketnoi.NextId("tbl_phieuthu", "sophieu", 5)
         dNgaylap.EditValue = Now
         MoText(True)
@@ -197,8 +196,7 @@ Public Class frmPhieuthuNo
 
     Private Sub cmdLuu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLuu.Click
         If TextRong() Then Exit Sub
-        Dim ngay As Date = CDate(dNgaylap.EditValue)
-        ngay = ngay.AddTicks(-(ngay.Ticks Mod TimeSpan.TicksPerSecond))
+        Dim ngay As Date = dNgaylap.EditValue
         strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; Nợ cũ: " & FormatNumber(txtNocu.EditValue, 0) & "; Đã trả: " & FormatNumber(txtDatra.EditValue, 0) & "; Còn nợ: " & FormatNumber(txtConno.EditValue, 0) & "; Khách hàng: " & txtTenKH.Text & "; Ghi chú: " & txtGhichu.Text
         If moi Then
             ' The running debt is taken from the latest debt row, so a receipt may not go before it.
@@ -217,20 +215,15 @@ Public Class frmPhieuthuNo
         End If
         MsgBox(If(moi, "Lưu thành công", "Sửa thành công"))
         moi = False
-        sua = False
         MoText(False)
-        MoButton(True, False, False, True, True, True)
         LoadPhieu()
         cmdMoi.Focus()
     End Sub
 
     Private Sub cmdBoqua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBoqua.Click
         moi = False
-        sua = False
         MoText(False)
-        MoButton(True, False, False, False, False, False)
-        If indext < 0 Then indext = 0
-        HienPhieu()
+        HienPhieu(indext)
     End Sub
 
     ''' <summary>
@@ -264,7 +257,6 @@ Public Class frmPhieuthuNo
         Else
             ngaysua = dNgaylap.EditValue
             moi = False
-            sua = True
             MoText(True)
             MoButton(False, True, True, False, False, False)
             txtDatra.Focus()

@@ -248,7 +248,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell1.StylePriority.UseTextAlignment = False
         Me.XrTableCell1.Text = "Số phiếu:"
         Me.XrTableCell1.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell1.Weight = 1.0R
+        Me.XrTableCell1.Weight = 0.8R
         '
         'XrTableCell2
         '
@@ -268,7 +268,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell3.StylePriority.UseTextAlignment = False
         Me.XrTableCell3.Text = "Ngày đóng:"
         Me.XrTableCell3.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell3.Weight = 1.0R
+        Me.XrTableCell3.Weight = 1.1R
         '
         'XrTableCell4
         '
@@ -277,7 +277,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell4.Name = "XrTableCell4"
         Me.XrTableCell4.StylePriority.UseTextAlignment = False
         Me.XrTableCell4.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell4.Weight = 1.0R
+        Me.XrTableCell4.Weight = 1.1R
         '
         'XrTableRow1
         '
@@ -295,7 +295,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell5.StylePriority.UseTextAlignment = False
         Me.XrTableCell5.Text = "Nợ gốc:"
         Me.XrTableCell5.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell5.Weight = 1.0R
+        Me.XrTableCell5.Weight = 0.8R
         '
         'XrTableCell6
         '
@@ -315,7 +315,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell7.StylePriority.UseTextAlignment = False
         Me.XrTableCell7.Text = "Lãi suất (%):"
         Me.XrTableCell7.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell7.Weight = 1.0R
+        Me.XrTableCell7.Weight = 1.1R
         '
         'XrTableCell8
         '
@@ -324,7 +324,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell8.Name = "XrTableCell8"
         Me.XrTableCell8.StylePriority.UseTextAlignment = False
         Me.XrTableCell8.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell8.Weight = 1.0R
+        Me.XrTableCell8.Weight = 1.1R
         '
         'XrTableRow2
         '
@@ -342,7 +342,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell9.StylePriority.UseTextAlignment = False
         Me.XrTableCell9.Text = "Trả gốc:"
         Me.XrTableCell9.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell9.Weight = 1.0R
+        Me.XrTableCell9.Weight = 0.8R
         '
         'XrTableCell10
         '
@@ -362,7 +362,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell11.StylePriority.UseTextAlignment = False
         Me.XrTableCell11.Text = "Trả lãi:"
         Me.XrTableCell11.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell11.Weight = 1.0R
+        Me.XrTableCell11.Weight = 1.1R
         '
         'XrTableCell12
         '
@@ -371,7 +371,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell12.Name = "XrTableCell12"
         Me.XrTableCell12.StylePriority.UseTextAlignment = False
         Me.XrTableCell12.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell12.Weight = 1.0R
+        Me.XrTableCell12.Weight = 1.1R
         '
         'XrTableRow3
         '
@@ -389,7 +389,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell13.StylePriority.UseTextAlignment = False
         Me.XrTableCell13.Text = "Nợ lãi:"
         Me.XrTableCell13.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell13.Weight = 1.0R
+        Me.XrTableCell13.Weight = 0.8R
         '
         'XrTableCell14
         '
@@ -409,7 +409,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell15.StylePriority.UseTextAlignment = False
         Me.XrTableCell15.Text = "Ngày tính lãi:"
         Me.XrTableCell15.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell15.Weight = 1.0R
+        Me.XrTableCell15.Weight = 1.1R
         '
         'XrTableCell16
         '
@@ -418,7 +418,7 @@ Partial Class rpPhieuThuLai
         Me.XrTableCell16.Name = "XrTableCell16"
         Me.XrTableCell16.StylePriority.UseTextAlignment = False
         Me.XrTableCell16.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
-        Me.XrTableCell16.Weight = 1.0R
+        Me.XrTableCell16.Weight = 1.1R
         '
         'XrTableRow4
         '

@@ -64,10 +64,8 @@ Public Class TdsSession
         buf.SetLength(0)
         Do
             Dim n = Math.Min(packetSize - 8, data.Length - pos), len = n + 8
-            Dim packet(len - 1) As Byte
-            New Byte() {type, If(pos + n >= data.Length, 1, 0), len >> 8, len And 255, 0, 0, id And 255, 0}.CopyTo(packet, 0)
-            Array.Copy(data, pos, packet, 8, n)
-            net.Write(packet)
+            Dim head = New Byte() {type, If(pos + n >= data.Length, 1, 0), len >> 8, len And 255, 0, 0, id And 255, 0}
+            net.Write(head.Concat(New ArraySegment(Of Byte)(data, pos, n)).ToArray())
             pos += n : id += 1
         Loop While pos < data.Length
     End Sub
@@ -183,7 +181,8 @@ Public Class TdsSession
     End Function
 
     ' ---- requests ----
-    ' RPC: sp_executesql (ProcID 10) with NVARCHAR parameters: statement, declarations, then the named values.
+    ' RPC: sp_executesql (ProcID 10): statement, declarations, then the named values (NVARCHAR, or the int, bit,
+    ' float, decimal, money and datetime values SqlClient sends for numbers and dates, passed on as their text).
     Sub Rpc(d As Byte(), reset As Boolean)
         Dim p = BitConverter.ToInt32(d, 0), proc As String
         Dim nameLen = BitConverter.ToUInt16(d, p)
@@ -193,11 +192,32 @@ Public Class TdsSession
         While p < d.Length
             Dim name = Encoding.Unicode.GetString(d, p + 1, 2 * d(p))
             p += 1 + 2 * d(p) + 1
-            If d(p) <> &HE7 OrElse (proc <> "10" AndAlso proc.ToLower() <> "sp_executesql") Then
-                ErrorToken(50000, 16, "The SQL Server stand-in runs only sp_executesql with NVARCHAR parameters.") : Done(2, 0) : Send()
+            Dim type = d(p), value As String = Nothing
+            If proc <> "10" AndAlso proc.ToLower() <> "sp_executesql" OrElse Array.IndexOf(New Byte() {&HE7, &H26, &H68, &H6D, &H6A, &H6C, &H6E, &H6F}, type) < 0 Then
+                ErrorToken(50000, 16, "The SQL Server stand-in runs only sp_executesql with text, number and datetime parameters.") : Done(2, 0) : Send()
                 Return
             End If
-            Dim maxLen = BitConverter.ToUInt16(d, p + 1), value As String = Nothing
+            If type <> &HE7 Then
+                p += If(type = &H6A OrElse type = &H6C, 4, 2)
+                Dim n = d(p), scale = d(p - 1), v = New Byte(15) {}
+                p += 1
+                Array.Copy(d, p, v, 0, Math.Min(n, 16))
+                If n > 0 Then
+                    Select Case type
+                        Case &H26 : value = If(n = 1, v(0), If(n = 2, BitConverter.ToInt16(v, 0), If(n = 4, BitConverter.ToInt32(v, 0), BitConverter.ToInt64(v, 0)))).ToString()
+                        Case &H68 : value = If(v(0) <> 0, "1", "0")
+                        Case &H6D : value = If(n = 4, BitConverter.ToSingle(v, 0), BitConverter.ToDouble(v, 0)).ToString("R", CultureInfo.InvariantCulture)
+                        Case &H6E : value = (If(n = 4, BitConverter.ToInt32(v, 0), (CLng(BitConverter.ToInt32(v, 0)) << 32) Or BitConverter.ToUInt32(v, 4)) / 10000D).ToString(CultureInfo.InvariantCulture)
+                        Case &H6F : value = New DateTime(1900, 1, 1).AddDays(If(n = 4, BitConverter.ToUInt16(v, 0), BitConverter.ToInt32(v, 0))).AddMilliseconds(If(n = 4, BitConverter.ToUInt16(v, 2) * 60000.0, Math.Round(BitConverter.ToUInt32(v, 4) * 10 / 3.0))).ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture)
+                        Case Else
+                            Dim digits = New Numerics.BigInteger(v.Skip(1).Take(n - 1).Concat({CByte(0)}).ToArray())
+                            value = If(v(0) = 0, "-", "") & (CDec(digits.ToString()) / CDec(Math.Pow(10, scale))).ToString(CultureInfo.InvariantCulture)
+                    End Select
+                End If
+                params.Add((name, value)) : p += n
+                Continue While
+            End If
+            Dim maxLen = BitConverter.ToUInt16(d, p + 1)
             p += 8
             If maxLen = &HFFFF Then
                 Dim total = BitConverter.ToUInt64(d, p), parts As New MemoryStream()

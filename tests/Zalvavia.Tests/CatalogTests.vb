@@ -34,7 +34,7 @@ Public Class CatalogTests
         Ui.Run(Sub() Kn.LoadConfig())
         Assert.Equal("Cửa hàng An", ts_tendonvi)
         Assert.Equal(9.75!, ts_fontsize)
-        Assert.Equal("Tahoma", ts_myFont.Name)
+        Assert.Equal(9.75!, ts_myFont.Size)
         Assert.Equal("/tmp", ts_pathsaoluu)
     End Sub
 

@@ -12,6 +12,7 @@ Public Module Ui
     Private ReadOnly handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly handled As New HashSet(Of Form)
     Private host As Control
+    Private handlerError As Exception
 
     Private Sub StartThread()
         Dim ready As New ManualResetEvent(False)
@@ -43,6 +44,8 @@ Public Module Ui
                                               err = ex
                                           End Try
                                       End Sub))
+        If err Is Nothing Then err = handlerError
+        handlerError = Nothing
         If err IsNot Nothing Then Throw New Exception("UI step failed: " & err.Message, err)
     End Sub
 
@@ -57,6 +60,16 @@ Public Module Ui
         handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handler(CType(f, T))))
     End Sub
 
+    ''' <summary>Raises a key press on a control as the keyboard would (its KeyDown handlers run).</summary>
+    Public Sub Key(ByVal c As Control, ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>Raises a control's Enter or Leave event as focus moving in or out would.</summary>
+    Public Sub Focus(ByVal c As Control, ByVal eventName As String)
+        GetType(Control).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Public Sub Reset()
         Messages.Clear()
         answers.Clear()
@@ -68,6 +81,7 @@ Public Module Ui
     End Function
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        handled.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible) ' a dialog shown again is handled again
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse handled.Contains(f) Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
@@ -78,11 +92,20 @@ Public Module Ui
                 Return
             End If
             Dim i = handlers.FindIndex(Function(h) h.Key Is f.GetType())
-            If i >= 0 AndAlso f.Modal Then
+            ' A form is handled once its Load is over and it is shown (Load may run DoEvents, which ticks).
+            If i >= 0 AndAlso f.Modal AndAlso CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) Then
                 handled.Add(f)
                 Dim h = handlers(i).Value
                 handlers.RemoveAt(i)
-                h(f)
+                ' Run outside the tick, so message boxes the handler causes get answered too.
+                host.BeginInvoke(New MethodInvoker(Sub()
+                                                       Try
+                                                           h(f)
+                                                       Catch ex As Exception
+                                                           handlerError = ex
+                                                           f.Close()
+                                                       End Try
+                                                   End Sub))
                 Return
             End If
         Next

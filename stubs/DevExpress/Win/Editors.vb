@@ -124,7 +124,8 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
-            If IsNumeric AndAlso Not Char.IsControl(e.KeyChar) AndAlso Not Char.IsDigit(e.KeyChar) AndAlso ".,-".IndexOf(e.KeyChar) < 0 Then e.Handled = True
+            ' The program's numeric masks are all "n0": digits, group separators and a sign only.
+            If IsNumeric AndAlso Not Char.IsControl(e.KeyChar) AndAlso Not Char.IsDigit(e.KeyChar) AndAlso (CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator & "-").IndexOf(e.KeyChar) < 0 Then e.Handled = True
             MyBase.OnKeyPress(e)
         End Sub
 
