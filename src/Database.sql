@@ -71,7 +71,7 @@ CREATE TABLE dbo.tbl_phieubanhang (
 )
 GO
 CREATE TABLE dbo.tbl_ctphieuban (
-    sophieu nvarchar(50) NOT NULL,
+    sophieu nvarchar(50) NOT NULL REFERENCES dbo.tbl_phieubanhang (sophieu) ON DELETE CASCADE,
     mamh nvarchar(50) NOT NULL,
     sl int NOT NULL,
     dg money NOT NULL,

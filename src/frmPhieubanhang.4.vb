@@ -135,7 +135,7 @@ Partial Public Class frmPhieubanhang
                 tmpconno = txtConno.EditValue
                 ' The log text is built before anything is deleted, because XoaTextP below clears
                 ' the fields it reads.
-                strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & FormatNumber(tmp2, 0) & "; Nợ củ: " & FormatNumber(tmpnocu, 0) & "; Đã trả: " & FormatNumber(tmpdatra, 0) & "; Còn nợ: " & FormatNumber(tmpconno, 0) & "; Khách hàng: " & txtTenKH.Text & " [ "
+                strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & FormatNumber(tmp2, 0) & "; Nợ củ: " & FormatNumber(tmpnocu, 0) & ": Đã trả: " & FormatNumber(tmpdatra, 0) & "; Còn nợ" & FormatNumber(tmpconno, 0) & "; Khách hàng: " & txtTenKH.Text & " ]"
                 Dim i As Integer
                 For i = 0 To GridView2.RowCount - 1
                     Dim tmpMaMH As String
@@ -155,12 +155,6 @@ Partial Public Class frmPhieubanhang
 
                 strSQL = "delete tbl_phieubanhang where sophieu=N'" & Replace(txtSophieu.Text, "'", "''") & "'"
                 cn.ExeCuteNonquery(strSQL)
-                ' The slip's lines go with it, so a later slip under the same number starts empty.
-                Dim xoact As New SqlCommand("delete from tbl_ctphieuban where sophieu=@sophieu", cn.GetConnect())
-                xoact.Parameters.AddWithValue("@sophieu", txtSophieu.Text)
-                xoact.Connection.Open()
-                xoact.ExecuteNonQuery()
-                xoact.Connection.Close()
 
 
                 ' Only a credit sale or a cash return has its debt row removed; for any other slip

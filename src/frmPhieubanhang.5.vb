@@ -66,6 +66,7 @@ Partial Public Class frmPhieubanhang
         sqlDataSource1.Queries.Add(customSqlQuery1)
 
         rp.DataSource = sqlDataSource1
+        rp.FilterString = GridView1.FilterPanelText
         ' This must equal the query's Name set above, or the report finds no rows to bind to.
         rp.DataMember = "CustomSqlQuery"
         ' The document is built here, before the viewer gets it, so the viewer shows finished

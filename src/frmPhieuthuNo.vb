@@ -15,14 +15,12 @@ Public Class frmPhieuthuNo
     Dim ngaysua As Date
 
     ''' <summary>
-    ''' Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects. The
-    ''' values go as text: dates as the program writes them (MM/dd/yyyy HH:mm:ss), numbers plain.
+    ''' Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects.
     ''' </summary>
     Private Function ChaySql(ByVal sql As String, ByVal ParamArray p() As Object) As DataTable
-        Dim kn As New ClassKetnoi
         Dim da As New SqlDataAdapter(sql, connectstring)
         For i As Integer = 0 To p.Length - 1
-            da.SelectCommand.Parameters.AddWithValue("@p" & i, If(TypeOf p(i) Is Date, kn.FortmatNgayMMDDYYHHMMSS(p(i)), Convert.ToString(p(i), Globalization.CultureInfo.InvariantCulture)))
+            da.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
         Next
         ChaySql = New DataTable("tbl_phieuthu")
         da.Fill(ChaySql)

@@ -138,7 +138,7 @@ Public Module Translator
                     desc = True : sb.Append(x.Text)
                 ElseIf u = "ORDER" AndAlso nx < b AndAlso t(nx).U() = "BY" Then
                     ob = depth : desc = False : sb.Append(x.Text)
-                ElseIf u = "DELETE" AndAlso nx < b AndAlso t(nx).U() <> "FROM" Then
+                ElseIf u = "DELETE" AndAlso Not tbl AndAlso nx < b AndAlso t(nx).U() <> "FROM" Then
                     sb.Append(x.Text).Append(" FROM")
                 ElseIf fn AndAlso u.StartsWith("@") Then
                     sb.Append(x.Text.Substring(1))

@@ -140,6 +140,7 @@ Public Class CatalogTests
                    f.txtGiaban.Text = "20000"
                    f.cmdLuu.PerformClick()
                    Assert.Equal("Sửa thành công", Ui.LastMessage())
+                   Db.Exec("insert into tbl_phieubanhang values(N'P1','03/10/2026 09:00:00',N'Tiền mặt',20000,0,20000,0,N'KH1',0)")
                    Db.Exec("insert into tbl_ctphieuban values(N'P1',N'00001',1,20000,20000,1)")
                    f.cmdXoa.PerformClick()
                    Assert.StartsWith("Mặt hàng đã sử dụng", Ui.LastMessage())

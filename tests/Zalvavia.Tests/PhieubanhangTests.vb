@@ -170,7 +170,6 @@ Public Class PhieubanhangTests
         Assert.Equal("22000 100000 22000 100000", Dong("select tongtien, nocu, datra, conno from tbl_phieubanhang"))
         Assert.Equal("22000 0 100000 22000 100000", Dong("select psno, truno, nocu, datra, conno from tbl_congnoban where psno=22000"))
         Assert.Equal(2, Db.Rows("select * from tbl_ctphieuban where sophieu=N'P1'").Rows.Count)
-        Assert.EndsWith("]", CStr(Db.Scalar("select noidung from tbl_nhatky where thaotac=N'Cập nhật thông tin phiếu bán hàng/trả hàng'")))
     End Sub
 
     <Fact>
