@@ -15,8 +15,19 @@ Public Class MainTests
         Ui.WhenShown(Of frmKichHoat)(Sub(k) k.Close())
     End Sub
 
+    ' Clicks a menu item and checks that it opens its form (closed again at once).
+    Private Shared Sub Opens(Of T As Form)(ByVal item As DevExpress.XtraBars.BarButtonItem)
+        Dim shown = False
+        Ui.WhenShown(Of T)(Sub(f)
+                               shown = True
+                               f.Close()
+                           End Sub)
+        item.PerformClick()
+        Assert.True(shown, item.Caption)
+    End Sub
+
     <Fact>
-    Public Sub StartWithGoodSettingsFillsTheStatusBarAndExitWithYesBacksUp()
+    Public Sub StartWithGoodSettingsFillsTheStatusBarOpensEveryMenuFormAndExitWithYesBacksUp()
         Db.Fresh()
         Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Db.Exec("insert into tbl_confighethong values(N'Cửa hàng An',N'1 Lê Lợi',N'0901',N'Huế',N'',N'',N'',N'',N'',N'',0,N'',0,N'',N'" & folder & "')")
@@ -30,6 +41,12 @@ Public Class MainTests
                    Assert.Equal("Bản dùng thử", Main.barLoaibq.Caption)
                    Assert.Equal("Hạn dùng: 0", Main.barHandung.Caption)
                    Assert.Equal(Color.DarkRed, Main.barHandung.ItemAppearance.Normal.BackColor)
+                   Opens(Of frmCaiDatThamSo)(Main.barThamso) : Opens(Of frmSaoLuu)(Main.barSaoluu) : Opens(Of frmPhucHoi)(Main.barPhuchoi)
+                   Opens(Of frmKhachhang)(Main.barKhachhang) : Opens(Of frmMathang)(Main.barMathang) : Opens(Of frmTangpham)(Main.barTangpham)
+                   Opens(Of frmPhieubanhang)(Main.barLapphieu) : Opens(Of frmPhieuthuNo)(Main.barThuno)
+                   Opens(Of frmTamtinhLai)(Main.barNoquahan) : Opens(Of frmPhieutangpham)(Main.barPhieutangpham)
+                   Opens(Of frmPhieuhoiNo)(Main.barPhieuhoi) : Opens(Of frmPhieuGiaodich)(Main.barDonglai)
+                   Opens(Of frmThongkeBanhang)(Main.barTKBanhang) : Opens(Of frmThongkeCongno)(Main.barTKCongno)
                    Ui.Answer(DialogResult.Cancel)
                    Main.Close()
                    Assert.True(Main.Visible)
