@@ -1,24 +1,35 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Connects the way the program does (the ModuleBien values and ClassKetnoi.CheckConnect) to the
-''' test database, empties its tables for each test, and reads rows back for the assertions.
+''' Starts the program once against the test database (so the tests begin behind its licence check),
+''' empties its tables for each test, and reads rows back for the assertions.
 ''' </summary>
 Public Module Db
     Public ReadOnly Kn As New ClassKetnoi
 
     Public Sub Fresh()
-        Ui.Reset()
         If connectstring Is Nothing Then
-            servername = Setting("ZALVAVIA_SERVER", "127.0.0.1")
-            databasename = Setting("ZALVAVIA_TEST_DB", "ZalvaviaTest")
-            taikhoankn = Setting("ZALVAVIA_LOGIN", "sa")
-            matkhaukn = Setting("ZALVAVIA_PASSWORD", "sa")
-            Assert.True(Kn.CheckConnect(servername, databasename, taikhoankn, matkhaukn), "CheckConnect failed")
+            ' Every test begins behind the licence check: the program starts as it does for a user
+            ' (its settings, the connection test, the licence check answered as a trial), then its
+            ' main window is closed without a backup.
+            Dim settings = Zalvavia.My.MySettings.Default
+            settings.servername = Setting("ZALVAVIA_SERVER", "127.0.0.1")
+            settings.databasename = Setting("ZALVAVIA_TEST_DB", "ZalvaviaTest")
+            settings.usenameconnect = Setting("ZALVAVIA_LOGIN", "sa")
+            settings.pasconect = Setting("ZALVAVIA_PASSWORD", "sa")
+            Ui.WhenShown(Of frmKichHoat)(Sub(k) k.Close())
+            Ui.Run(Sub()
+                       Dim main = Zalvavia.My.MyProject.Forms.frmMain
+                       main.Show()
+                       Ui.Answer(DialogResult.No)
+                       main.Close()
+                   End Sub)
+            Assert.Equal("Bản quyền chưa đăng ký", strloibanquyen)
         End If
         For Each r As DataRow In Rows("select table_name from information_schema.tables where table_schema='dbo' and table_type='BASE TABLE'").Rows
             Kn.ExeCuteNonquery("delete from dbo." & CStr(r(0)))
         Next
+        Ui.Reset()
     End Sub
 
     Public Function Setting(ByVal name As String, ByVal fallback As String) As String
