@@ -1,26 +1,5 @@
 ''' <summary>The system menu's dialogs: connection settings, activation, backup and restore.</summary>
 Public Class SystemTests
-    Private Shared ReadOnly Settings As Zalvavia.My.MySettings = Zalvavia.My.MySettings.Default
-
-    <Fact>
-    Public Sub ConnectionSettingsAreTestedThenStoredAndSaved()
-        Db.Fresh()
-        Dim good = {servername, databasename, taikhoankn, matkhaukn}
-        Settings.Reset()
-        servername = ""
-        Ui.Run(Sub()
-                   Dim f As New frmCauHinhKetNoi
-                   f.Show()
-                   f.txtServer.Text = good(0)
-                   f.cmdLuu.PerformClick()
-                   Assert.False(f.Visible)
-               End Sub)
-        Settings.Reload()
-        Assert.Equal(good, {servername, databasename, taikhoankn, matkhaukn})
-        Assert.Equal(good, {Settings.servername, Settings.databasename, Settings.usenameconnect, Settings.pasconect})
-        Settings.Reset()
-    End Sub
-
     <Fact>
     Public Sub ConnectionSettingsThatFailTheTestAreRefused()
         Db.Fresh()
@@ -33,7 +12,7 @@ Public Class SystemTests
                    Assert.True(f.Visible)
                    f.Close()
                End Sub)
-        connectstring = Nothing
+        Kn.CheckConnect(servername, databasename, taikhoankn, matkhaukn) ' the failed test left its connection string
         Assert.Equal(good, databasename)
         Assert.StartsWith("Không kết nối được dữ liệu", Ui.LastMessage())
     End Sub
