@@ -11,7 +11,7 @@ pgq "DROP DATABASE IF EXISTS \"$ZALVAVIA_TEST_DB\" WITH (FORCE)"
 "$SQLSERVER" --script src/Database.sql --database "$ZALVAVIA_TEST_DB"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/Zalvavia.Tests/bin/Debug/Zalvavia.Tests.dll -parallel none -noshadow | tee /tmp/zalvavia-tests.log
+MONO_IOMAP=all xvfb-run -a mono "$runner" tests/Zalvavia.Tests/bin/Debug/Zalvavia.Tests.exe -parallel none -noshadow | tee /tmp/zalvavia-tests.log
 rc=${PIPESTATUS[0]}
 set -e
 line=$(grep -E "Total: [0-9]+" /tmp/zalvavia-tests.log | tail -1)

@@ -7,7 +7,7 @@
 Public Module FunctionUS
     Public Function GetCPUID() As String
         For Each f As String In New String() {"/etc/machine-id", "/var/lib/dbus/machine-id"}
-            If IO.File.Exists(f) Then Return Trim(IO.File.ReadAllText(f))
+            If IO.File.Exists(f) Then Return IO.File.ReadAllText(f).Trim()
         Next
         Return ""
     End Function

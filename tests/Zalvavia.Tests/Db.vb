@@ -9,6 +9,9 @@ Public Module Db
 
     Public Sub Fresh()
         If connectstring Is Nothing Then
+            ' The settings find the program's configuration through the entry assembly, as at the
+            ' program's start: this assembly (its .config is src/app.config) becomes the entry.
+            If Reflection.Assembly.GetEntryAssembly() Is Nothing Then AppDomain.CurrentDomain.ExecuteAssembly(GetType(Db).Assembly.Location)
             ' Every test begins behind the licence check: the program starts as it does for a user
             ' (its settings, the connection test, the licence check answered as a trial), then its
             ' main window is closed without a backup.
@@ -30,6 +33,10 @@ Public Module Db
             Kn.ExeCuteNonquery("delete from dbo." & CStr(r(0)))
         Next
         Ui.Reset()
+    End Sub
+
+    ''' <summary>The entry point Fresh executes; it does nothing.</summary>
+    Public Sub Main()
     End Sub
 
     Public Function Setting(ByVal name As String, ByVal fallback As String) As String

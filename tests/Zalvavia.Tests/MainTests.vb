@@ -10,9 +10,13 @@ Public Class MainTests
     End Property
 
     ' The licence check comes first on every start here: no licence is registered, so the program
-    ' asks whether to register or try, opens the activation dialog and goes on as a trial.
+    ' asks whether to register or try, opens the activation dialog (its machine code has no line end)
+    ' and goes on as a trial.
     Private Shared Sub PassTheLicencePromptAsATrial()
-        Ui.WhenShown(Of frmKichHoat)(Sub(k) k.Close())
+        Ui.WhenShown(Of frmKichHoat)(Sub(k)
+                                         Assert.DoesNotMatch("\s", k.txtMamay.Text)
+                                         k.Close()
+                                     End Sub)
     End Sub
 
     ' Clicks a menu item and checks that it opens its form (closed again at once).
