@@ -28,7 +28,7 @@ Partial Public Class frmPhieuGiaodich
             txtTragoc.Focus()
             Return True
         End If
-        If txtNolai.EditValue > txtNolaihoi.EditValue + txtNogocHoi.EditValue * (txtLaisuat.EditValue / 100) / 30 * DateDiff(DateInterval.Day, CDate(dNgaytinh.EditValue), CDate(dNgayLap.EditValue)) Then
+        If txtNolai.EditValue > txtNolaihoi.EditValue + txtNogocHoi.EditValue * (txtLaisuat.EditValue / 100) / 30 * (DateDiff(DateInterval.Day, CDate(dNgaytinh.EditValue), CDate(dNgayLap.EditValue)) + 1) Then
             MsgBox("Số tiền nợ lãi không thể > số tiền đóng lãi")
             txtNolai.EditValue = 0
             txtNolai.Focus()

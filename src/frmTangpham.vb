@@ -227,12 +227,12 @@ Public Class frmTangpham
     Function ngaythaotac() As String
         Dim days As String
         Dim months As String
-        If System.DateTime.Now.Day < 10 Then days = "0" & System.DateTime.Now.Day Else : days = System.DateTime.Now.Day
-        If System.DateTime.Now.Month < 10 Then months = "0" & System.DateTime.Now.Month Else : months = System.DateTime.Now.Month
+        If System.DateTime.Now.Day < 10 Then days = "0" & System.DateTime.Now.Day Else days = System.DateTime.Now.Day
+        If System.DateTime.Now.Month < 10 Then months = "0" & System.DateTime.Now.Month Else months = System.DateTime.Now.Month
         Dim dtm As String = months & "/" & days & "/" & System.DateTime.Now.Year
-        If System.DateTime.Now.Hour < 10 Then dtm = dtm & " 0" & System.DateTime.Now.Hour Else : dtm = dtm & " " & System.DateTime.Now.Hour
-        If System.DateTime.Now.Minute < 10 Then dtm = dtm & ":0" & System.DateTime.Now.Minute Else : dtm = dtm & ":" & System.DateTime.Now.Minute
-        If System.DateTime.Now.Second < 10 Then dtm = dtm & ":0" & System.DateTime.Now.Second Else : dtm = dtm & ":" & System.DateTime.Now.Second
+        If System.DateTime.Now.Hour < 10 Then dtm = dtm & " 0" & System.DateTime.Now.Hour Else dtm = dtm & " " & System.DateTime.Now.Hour
+        If System.DateTime.Now.Minute < 10 Then dtm = dtm & ":0" & System.DateTime.Now.Minute Else dtm = dtm & ":" & System.DateTime.Now.Minute
+        If System.DateTime.Now.Second < 10 Then dtm = dtm & ":0" & System.DateTime.Now.Second Else dtm = dtm & ":" & System.DateTime.Now.Second
         Return dtm
     End Function
     ''' <summary>

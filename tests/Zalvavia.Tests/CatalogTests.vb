@@ -160,6 +160,8 @@ Public Class CatalogTests
         Db.Fresh()
         Ui.Run(Sub()
                    Dim f = Open(Of frmTangpham)()
+                   ' The log time parses whatever the clock shows (every part zero-padded).
+                   Date.ParseExact(f.ngaythaotac(), "MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
                    f.cmdMoi.PerformClick()
                    f.cmdLuu.PerformClick()
                    Assert.Equal("Chưa có họ tên tặng phẩm", Ui.LastMessage())

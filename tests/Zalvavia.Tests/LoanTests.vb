@@ -113,6 +113,30 @@ Public Class LoanTests
     End Sub
 
     <Fact>
+    Public Sub CarryingAllTheInterestDueIsAcceptedAndMoreIsRefused()
+        Db.Fresh()
+        Db.Exec("insert into tbl_khachhang values(N'KH01',N'Nguyễn An',N'Huế',N'0905','')")
+        Db.Exec("insert into tbl_phieuhoi values(N'A','12/01/2026 08:00:00',5000000,N'KH01','12/06/2026',20000,N'',0)")
+        Ui.Run(Sub()
+                   Dim f = OpenGiaodich()
+                   f.cmdMoi.PerformClick()
+                   f.dNgayLap.EditValue = #12/15/2026 10:00:00 AM#
+                   f.txtLaisuat.EditValue = 3
+                   f.txtTragoc.EditValue = 1000000
+                   ' 20,000 owed + 5,000,000 × 3%/30 × 10 days (12/06 to 12/15, both counted).
+                   f.txtNolai.EditValue = 70001
+                   f.cmdLuu.PerformClick()
+                   Assert.Equal("Số tiền nợ lãi không thể > số tiền đóng lãi", Ui.LastMessage())
+                   f.txtNolai.EditValue = 70000
+                   Assert.Equal(0.0, CDbl(f.txtTralai.EditValue), 4)
+                   f.cmdLuu.PerformClick()
+                   Assert.Equal("Lưu thành công", Ui.LastMessage())
+                   f.Close()
+               End Sub)
+        Assert.Equal(70000D, CDec(LoanRow("A")(1)))
+    End Sub
+
+    <Fact>
     Public Sub PayingOffPrincipalAndInterestSettlesTheLoan()
         Db.Fresh()
         Db.Exec("insert into tbl_khachhang values(N'KH01',N'Nguyễn An',N'Huế',N'0905','')")
