@@ -90,6 +90,17 @@ Public Class ClassKetnoi
         cn.Close()
         GetTable = dtf
     End Function
+    ''' <summary>
+    ''' Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects.
+    ''' </summary>
+    Public Function ChaySql(ByVal sql As String, ByVal ParamArray p() As Object) As DataTable
+        Dim da As New SqlClient.SqlDataAdapter(sql, ModuleBien.connectstring)
+        For i As Integer = 0 To p.Length - 1
+            da.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+        Next
+        ChaySql = New DataTable
+        da.Fill(ChaySql)
+    End Function
 
 
     Public Sub ExeCuteNonquery(ByVal sql As String)

@@ -74,13 +74,11 @@ Partial Public Class frmPhieubanhang
     End Sub
 
     ''' <summary>
-    ''' Runs a lookup whose statement takes the code as @ma, and returns its first row or Nothing.
+    ''' Runs a lookup whose statement takes the code as @p0, and returns its first row or Nothing.
     ''' </summary>
     Private Function TraCuu(ByVal sql As String, ByVal ma As String) As DataRow
-        Dim da As New SqlClient.SqlDataAdapter(sql, connectstring)
-        da.SelectCommand.Parameters.AddWithValue("@ma", ma)
-        Dim t As New DataTable
-        da.Fill(t)
+        Dim kn As New ClassKetnoi
+        Dim t As DataTable = kn.ChaySql(sql, ma)
         If t.Rows.Count > 0 Then Return t.Rows(0)
         Return Nothing
     End Function
@@ -210,7 +208,7 @@ Partial Public Class frmPhieubanhang
         If cmdLuu.Enabled Then
             ' An edit keeps the loaded Nợ cũ, because the latest debt row is then the slip's own.
             If moi Then
-                Dim r As DataRow = TraCuu("SELECT TOP 1 conno FROM dbo.tbl_congnoban WHERE makh=@ma ORDER BY ngayps DESC", txtMaKH.Text)
+                Dim r As DataRow = TraCuu("SELECT TOP 1 conno FROM dbo.tbl_congnoban WHERE makh=@p0 ORDER BY ngayps DESC", txtMaKH.Text)
                 txtNocu.EditValue = If(r Is Nothing, 0, r(0))
             End If
             Dim tong, psno, truno As Double
@@ -322,7 +320,7 @@ Partial Public Class frmPhieubanhang
 
     Private Sub txtMaKH_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMaKH.Leave, txtMakhT.Leave
         If sender.Text <> "" And sender.Text <> makhcu Then
-            Dim r As DataRow = TraCuu("SELECT makh, tenkh FROM dbo.tbl_khachhang WHERE makh=@ma", sender.Text)
+            Dim r As DataRow = TraCuu("SELECT makh, tenkh FROM dbo.tbl_khachhang WHERE makh=@p0", sender.Text)
             If r Is Nothing Then
                 MsgBox("Không tìm thấy khách hàng có mã số: " & sender.Text)
                 ' Clearing the code also clears the name through TextChanged.
@@ -341,7 +339,7 @@ Partial Public Class frmPhieubanhang
 
     Private Sub txtMaMH_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMaMH.Leave
         If txtMaMH.Text <> "" And txtMaMH.Text <> makhcu Then
-            Dim r As DataRow = TraCuu("SELECT mamh, tenmh, dvt, giaban FROM dbo.tbl_mathang WHERE mamh=@ma", txtMaMH.Text)
+            Dim r As DataRow = TraCuu("SELECT mamh, tenmh, dvt, giaban FROM dbo.tbl_mathang WHERE mamh=@p0", txtMaMH.Text)
             If r Is Nothing Then
                 MsgBox("Không tìm thấy mặt hàng có mã số: " & txtMaMH.Text)
                 txtMaMH.Text = ""

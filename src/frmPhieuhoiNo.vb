@@ -81,11 +81,8 @@ Public Class frmPhieuhoiNo
     ''' True, with a message, when the voucher already has a payment and so can no longer change.
     ''' </summary>
     Private Function CoDonglai() As Boolean
-        Dim da As New SqlDataAdapter("select sophieu from tbl_giaodichtienhoi where sophieuhoi=@sophieu", connectstring)
-        da.SelectCommand.Parameters.AddWithValue("@sophieu", txtSophieu.Text)
-        Dim t As New DataTable
-        da.Fill(t)
-        If t.Rows.Count > 0 Then
+        Dim kn As New ClassKetnoi
+        If kn.ChaySql("select sophieu from tbl_giaodichtienhoi where sophieuhoi=@p0", txtSophieu.Text).Rows.Count > 0 Then
             MsgBox("Phiếu hỏi đã có phiếu đóng lãi, không thể sửa hoặc xóa")
             Return True
         End If
@@ -274,10 +271,8 @@ Public Class frmPhieuhoiNo
     End Sub
     Private Sub txtMaKH_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMaKH.Leave
         If txtMaKH.Text <> "" And txtMaKH.Text <> makhcu Then
-            Dim da As New SqlDataAdapter("SELECT makh, tenkh FROM dbo.tbl_khachhang where makh=@makh", connectstring)
-            da.SelectCommand.Parameters.AddWithValue("@makh", txtMaKH.Text)
-            Dim t As New DataTable
-            da.Fill(t)
+            Dim kn As New ClassKetnoi
+            Dim t As DataTable = kn.ChaySql("SELECT makh, tenkh FROM dbo.tbl_khachhang where makh=@p0", txtMaKH.Text)
             If t.Rows.Count > 0 Then
                 txtMaKH.Text = t.Rows(0)(0)
                 txtTenKH.Text = t.Rows(0)(1)

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports DevExpress.XtraGrid.Views.Base
 
 ''' <summary>
@@ -9,20 +8,9 @@ Public Class frmPhieutangpham
     Dim moi As Boolean
     Dim indext As Integer
     Dim strcapnhatmoi As String
+    Dim kn As New ClassKetnoi
     ' The lines shown in gv2: the chosen voucher's, or the ones being entered.
     Dim dt_ct As DataTable
-
-    ''' <summary>
-    ''' Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects.
-    ''' </summary>
-    Private Function ChaySql(ByVal sql As String, ByVal ParamArray p() As Object) As DataTable
-        Dim da As New SqlDataAdapter(sql, connectstring)
-        For i As Integer = 0 To p.Length - 1
-            da.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
-        Next
-        ChaySql = New DataTable("tbl_phieutangpham")
-        da.Fill(ChaySql)
-    End Function
 
     Private Sub MoText(ByVal gt As Boolean)
         dNgaylap.Enabled = gt
@@ -57,12 +45,12 @@ Public Class frmPhieutangpham
             txtMaKH.Text = ""
             MoButton(True, False, False, False, False)
         End If
-        dt_ct = ChaySql("SELECT ct.matp AS [Mã TP], tp.tentp AS [Tên tặng phẩm], tp.dvt AS [ĐVT], ct.sl AS [SL] FROM dbo.tbl_cttangpham AS ct INNER JOIN dbo.tbl_tangpham AS tp ON ct.matp = tp.matp WHERE ct.sophieu = @p0 ORDER BY ct.stt", txtSophieu.Text)
+        dt_ct = kn.ChaySql("SELECT ct.matp AS [Mã TP], tp.tentp AS [Tên tặng phẩm], tp.dvt AS [ĐVT], ct.sl AS [SL] FROM dbo.tbl_cttangpham AS ct INNER JOIN dbo.tbl_tangpham AS tp ON ct.matp = tp.matp WHERE ct.sophieu = @p0 ORDER BY ct.stt", txtSophieu.Text)
         gv2.DataSource = New DataView(dt_ct)
     End Sub
 
     Private Sub LoadPhieu()
-        gv1.DataSource = New DataView(ChaySql("SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng] FROM dbo.tbl_phieutangpham AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh ORDER BY [Ngày lập] DESC"))
+        gv1.DataSource = New DataView(kn.ChaySql("SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng] FROM dbo.tbl_phieutangpham AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh ORDER BY [Ngày lập] DESC"))
         GridView1.Columns(1).DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         GridView1.Columns(1).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
         GridView1.BestFitColumns()
@@ -103,9 +91,9 @@ Public Class frmPhieutangpham
         If sender.Text = "" Or ten.Text <> "" Then Exit Sub
         Dim t As DataTable
         If sender Is txtMaKH Then
-            t = ChaySql("SELECT makh, tenkh FROM dbo.tbl_khachhang WHERE makh=@p0", sender.Text)
+            t = kn.ChaySql("SELECT makh, tenkh FROM dbo.tbl_khachhang WHERE makh=@p0", sender.Text)
         Else
-            t = ChaySql("SELECT matp, tentp, dvt FROM dbo.tbl_tangpham WHERE matp=@p0", sender.Text)
+            t = kn.ChaySql("SELECT matp, tentp, dvt FROM dbo.tbl_tangpham WHERE matp=@p0", sender.Text)
         End If
         If t.Rows.Count = 0 Then
             MsgBox(If(sender Is txtMaKH, "Không tìm thấy khách hàng có mã số: ", "Không tìm thấy tặng phẩm có mã số: ") & sender.Text)
@@ -154,10 +142,9 @@ Public Class frmPhieutangpham
     End Sub
 
     Private Sub cmdMoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMoi.Click
-        Dim ketnoi As New ClassKetnoi
         moi = True
         HienPhieu(-1)
-        txtSophieu.Text = ketnoi.NextId("tbl_phieutangpham", "sophieu", 5)
+        txtSophieu.Text = kn.NextId("tbl_phieutangpham", "sophieu", 5)
         dNgaylap.EditValue = Now
         MoText(True)
         MoButton(False, True, True, False, False)
@@ -192,16 +179,16 @@ Public Class frmPhieutangpham
         If TextRong() Then Exit Sub
         strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; Khách hàng: " & txtTenKH.Text & " ["
         If moi Then
-            ChaySql("INSERT INTO tbl_phieutangpham (sophieu, ngaylap, makh) VALUES (@p0, @p1, @p2)", txtSophieu.Text, dNgaylap.EditValue, txtMaKH.Text)
+            kn.ChaySql("INSERT INTO tbl_phieutangpham (sophieu, ngaylap, makh) VALUES (@p0, @p1, @p2)", txtSophieu.Text, dNgaylap.EditValue, txtMaKH.Text)
         Else
-            ChaySql("UPDATE tbl_phieutangpham SET ngaylap=@p0, makh=@p1 WHERE sophieu=@p2", dNgaylap.EditValue, txtMaKH.Text, txtSophieu.Text)
-            ChaySql("DELETE FROM tbl_cttangpham WHERE sophieu=@p0", txtSophieu.Text)
+            kn.ChaySql("UPDATE tbl_phieutangpham SET ngaylap=@p0, makh=@p1 WHERE sophieu=@p2", dNgaylap.EditValue, txtMaKH.Text, txtSophieu.Text)
+            kn.ChaySql("DELETE FROM tbl_cttangpham WHERE sophieu=@p0", txtSophieu.Text)
         End If
         For i As Integer = 0 To GridView2.RowCount - 1
-            ChaySql("INSERT INTO tbl_cttangpham (sophieu, matp, sl, stt) VALUES (@p0, @p1, @p2, @p3)", txtSophieu.Text, GridView2.GetRowCellValue(i, "Mã TP"), GridView2.GetRowCellValue(i, "SL"), i + 1)
+            kn.ChaySql("INSERT INTO tbl_cttangpham (sophieu, matp, sl, stt) VALUES (@p0, @p1, @p2, @p3)", txtSophieu.Text, GridView2.GetRowCellValue(i, "Mã TP"), GridView2.GetRowCellValue(i, "SL"), i + 1)
             strcapnhatmoi &= " Mã TP: " & GridView2.GetRowCellValue(i, "Mã TP") & "; Số lượng: " & GridView2.GetRowCellValue(i, "SL")
         Next
-        ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, @p1, @p2)", Now, If(moi, "Thêm mới phiếu tặng phẩm", "Cập nhật thông tin phiếu tặng phẩm"), strcapnhatmoi & " ]")
+        kn.ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, @p1, @p2)", Now, If(moi, "Thêm mới phiếu tặng phẩm", "Cập nhật thông tin phiếu tặng phẩm"), strcapnhatmoi & " ]")
         MsgBox(If(moi, "Lưu thành công", "Sửa thành công"))
         moi = False
         MoText(False)
@@ -223,9 +210,9 @@ Public Class frmPhieutangpham
             For i As Integer = 0 To GridView2.RowCount - 1
                 strcapnhatmoi &= " Mã TP: " & GridView2.GetRowCellValue(i, "Mã TP") & "; Số lượng: " & GridView2.GetRowCellValue(i, "SL")
             Next
-            ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Xóa phiếu tặng phẩm', @p1)", Now, strcapnhatmoi & " ]")
-            ChaySql("DELETE FROM tbl_cttangpham WHERE sophieu=@p0", txtSophieu.Text)
-            ChaySql("DELETE FROM tbl_phieutangpham WHERE sophieu=@p0", txtSophieu.Text)
+            kn.ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Xóa phiếu tặng phẩm', @p1)", Now, strcapnhatmoi & " ]")
+            kn.ChaySql("DELETE FROM tbl_cttangpham WHERE sophieu=@p0", txtSophieu.Text)
+            kn.ChaySql("DELETE FROM tbl_phieutangpham WHERE sophieu=@p0", txtSophieu.Text)
             LoadPhieu()
             cmdMoi.Focus()
         End If

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports DevExpress.Utils
 Imports DevExpress.XtraGrid.Views.Base
 
@@ -11,20 +10,9 @@ Public Class frmPhieuthuNo
     Dim moi As Boolean
     Dim indext As Integer
     Dim strcapnhatmoi As String
+    Dim kn As New ClassKetnoi
     ' The receipt's date before an edit: its debt row is found by it.
     Dim ngaysua As Date
-
-    ''' <summary>
-    ''' Runs sql with the values as parameters @p0, @p1, ... and returns the rows it selects.
-    ''' </summary>
-    Private Function ChaySql(ByVal sql As String, ByVal ParamArray p() As Object) As DataTable
-        Dim da As New SqlDataAdapter(sql, connectstring)
-        For i As Integer = 0 To p.Length - 1
-            da.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
-        Next
-        ChaySql = New DataTable("tbl_phieuthu")
-        da.Fill(ChaySql)
-    End Function
 
     Private Sub MoText(ByVal gt As Boolean)
         dNgaylap.Enabled = gt
@@ -80,7 +68,7 @@ Public Class frmPhieuthuNo
             End If
             Query &= " AND p.ngaylap >= @p1 AND p.ngaylap < @p2"
         End If
-        Dim dt_table As DataTable = ChaySql(Query & " ORDER BY [Ngày lập] DESC", txtMakhT.Text, If(dTungay.EditValue, Now.Date), DateAdd(DateInterval.Day, 1, If(dDenngay.EditValue, Now.Date)))
+        Dim dt_table As DataTable = kn.ChaySql(Query & " ORDER BY [Ngày lập] DESC", txtMakhT.Text, If(dTungay.EditValue, Now.Date), DateAdd(DateInterval.Day, 1, If(dDenngay.EditValue, Now.Date)))
         gv1.DataSource = New DataView(dt_table)
         GridView1.Columns(1).DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         GridView1.Columns(1).DisplayFormat.FormatType = FormatType.Custom
@@ -133,7 +121,7 @@ Public Class frmPhieuthuNo
     Private Sub txtMaKH_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaKH.Leave, txtMakhT.Leave
         Dim ten As DevExpress.XtraEditors.TextEdit = If(sender Is txtMaKH, txtTenKH, txtTenKHT)
         If sender.Text = "" Or ten.Text <> "" Then Exit Sub
-        Dim kh As DataTable = ChaySql("SELECT makh, tenkh FROM dbo.tbl_khachhang WHERE makh=@p0", sender.Text)
+        Dim kh As DataTable = kn.ChaySql("SELECT makh, tenkh FROM dbo.tbl_khachhang WHERE makh=@p0", sender.Text)
         If kh.Rows.Count = 0 Then
             MsgBox("Không tìm thấy khách hàng có mã số: " & sender.Text)
             sender.Text = ""
@@ -143,7 +131,7 @@ Public Class frmPhieuthuNo
         sender.Text = kh.Rows(0)(0)
         ten.Text = kh.Rows(0)(1)
         If sender Is txtMaKH Then
-            Dim no As DataTable = ChaySql("SELECT TOP 1 conno FROM dbo.tbl_congnoban WHERE makh=@p0 ORDER BY ngayps DESC", txtMaKH.Text)
+            Dim no As DataTable = kn.ChaySql("SELECT TOP 1 conno FROM dbo.tbl_congnoban WHERE makh=@p0 ORDER BY ngayps DESC", txtMaKH.Text)
             txtNocu.EditValue = If(no.Rows.Count = 0, 0, no.Rows(0)(0))
             txtConno.EditValue = txtNocu.EditValue - txtDatra.EditValue
         End If
@@ -159,10 +147,9 @@ Public Class frmPhieuthuNo
     End Sub
 
     Private Sub cmdMoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMoi.Click
-        Dim ketnoi As New ClassKetnoi
         moi = True
         HienPhieu(-1)
-        txtSophieu.Text = ketnoi.NextId("tbl_phieuthu", "sophieu", 5)
+        txtSophieu.Text = kn.NextId("tbl_phieuthu", "sophieu", 5)
         dNgaylap.EditValue = Now
         MoText(True)
         MoButton(False, True, True, False, False, False)
@@ -198,18 +185,18 @@ Public Class frmPhieuthuNo
         strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; Nợ cũ: " & FormatNumber(txtNocu.EditValue, 0) & "; Đã trả: " & FormatNumber(txtDatra.EditValue, 0) & "; Còn nợ: " & FormatNumber(txtConno.EditValue, 0) & "; Khách hàng: " & txtTenKH.Text & "; Ghi chú: " & txtGhichu.Text
         If moi Then
             ' The running debt is taken from the latest debt row, so a receipt may not go before it.
-            If ChaySql("SELECT ngayps FROM dbo.tbl_congnoban WHERE makh=@p0 AND ngayps>=@p1", txtMaKH.Text, ngay).Rows.Count > 0 Then
+            If kn.ChaySql("SELECT ngayps FROM dbo.tbl_congnoban WHERE makh=@p0 AND ngayps>=@p1", txtMaKH.Text, ngay).Rows.Count > 0 Then
                 MsgBox("Không thể thêm phiếu thu nợ có ngày giờ lập phiếu < ngày giờ của phiếu sau cùng đang tồn tại")
                 dNgaylap.Focus()
                 Exit Sub
             End If
-            ChaySql("INSERT INTO tbl_phieuthu (sophieu, ngaylap, nocu, datra, conno, ghichu, makh) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", txtSophieu.Text, ngay, txtNocu.EditValue, txtDatra.EditValue, txtConno.EditValue, txtGhichu.Text, txtMaKH.Text)
-            ChaySql("INSERT INTO tbl_congnoban (ngayps, makh, psno, truno, nocu, datra, conno) VALUES (@p0, @p1, 0, 0, @p2, @p3, @p4)", ngay, txtMaKH.Text, txtNocu.EditValue, txtDatra.EditValue, txtConno.EditValue)
-            ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Thêm mới phiếu thu nợ', @p1)", Now, strcapnhatmoi)
+            kn.ChaySql("INSERT INTO tbl_phieuthu (sophieu, ngaylap, nocu, datra, conno, ghichu, makh) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", txtSophieu.Text, ngay, txtNocu.EditValue, txtDatra.EditValue, txtConno.EditValue, txtGhichu.Text, txtMaKH.Text)
+            kn.ChaySql("INSERT INTO tbl_congnoban (ngayps, makh, psno, truno, nocu, datra, conno) VALUES (@p0, @p1, 0, 0, @p2, @p3, @p4)", ngay, txtMaKH.Text, txtNocu.EditValue, txtDatra.EditValue, txtConno.EditValue)
+            kn.ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Thêm mới phiếu thu nợ', @p1)", Now, strcapnhatmoi)
         Else
-            ChaySql("UPDATE tbl_phieuthu SET ngaylap=@p0, datra=@p1, conno=@p2, ghichu=@p3 WHERE sophieu=@p4", ngay, txtDatra.EditValue, txtConno.EditValue, txtGhichu.Text, txtSophieu.Text)
-            ChaySql("UPDATE tbl_congnoban SET ngayps=@p0, datra=@p1, conno=@p2 WHERE makh=@p3 AND ngayps=@p4", ngay, txtDatra.EditValue, txtConno.EditValue, txtMaKH.Text, ngaysua)
-            ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Cập nhật thông tin phiếu thu nợ', @p1)", Now, strcapnhatmoi)
+            kn.ChaySql("UPDATE tbl_phieuthu SET ngaylap=@p0, datra=@p1, conno=@p2, ghichu=@p3 WHERE sophieu=@p4", ngay, txtDatra.EditValue, txtConno.EditValue, txtGhichu.Text, txtSophieu.Text)
+            kn.ChaySql("UPDATE tbl_congnoban SET ngayps=@p0, datra=@p1, conno=@p2 WHERE makh=@p3 AND ngayps=@p4", ngay, txtDatra.EditValue, txtConno.EditValue, txtMaKH.Text, ngaysua)
+            kn.ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Cập nhật thông tin phiếu thu nợ', @p1)", Now, strcapnhatmoi)
         End If
         MsgBox(If(moi, "Lưu thành công", "Sửa thành công"))
         moi = False
@@ -229,7 +216,7 @@ Public Class frmPhieuthuNo
     ''' may change, because the rows after it start from its remaining debt.
     ''' </summary>
     Private Function CoPhieuSau() As Boolean
-        Return ChaySql("SELECT ngayps FROM dbo.tbl_congnoban WHERE makh=@p0 AND ngayps>@p1", txtMaKH.Text, dNgaylap.EditValue).Rows.Count > 0
+        Return kn.ChaySql("SELECT ngayps FROM dbo.tbl_congnoban WHERE makh=@p0 AND ngayps>@p1", txtMaKH.Text, dNgaylap.EditValue).Rows.Count > 0
     End Function
 
     Private Sub cmdXoa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdXoa.Click
@@ -239,9 +226,9 @@ Public Class frmPhieuthuNo
             MsgBox("Chỉ được phép xóa phiếu thu nợ sau cùng")
         ElseIf MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa phiếu thu nợ này không?", MsgBoxStyle.YesNo) Then
             strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; Nợ cũ: " & FormatNumber(txtNocu.EditValue, 0) & "; Đã trả: " & FormatNumber(txtDatra.EditValue, 0) & "; Còn nợ: " & FormatNumber(txtConno.EditValue, 0) & "; Khách hàng: " & txtTenKH.Text
-            ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Xóa phiếu thu nợ', @p1)", Now, strcapnhatmoi)
-            ChaySql("DELETE FROM tbl_phieuthu WHERE sophieu=@p0", txtSophieu.Text)
-            ChaySql("DELETE FROM tbl_congnoban WHERE makh=@p0 AND ngayps=@p1", txtMaKH.Text, dNgaylap.EditValue)
+            kn.ChaySql("INSERT INTO tbl_nhatky VALUES (@p0, N'Xóa phiếu thu nợ', @p1)", Now, strcapnhatmoi)
+            kn.ChaySql("DELETE FROM tbl_phieuthu WHERE sophieu=@p0", txtSophieu.Text)
+            kn.ChaySql("DELETE FROM tbl_congnoban WHERE makh=@p0 AND ngayps=@p1", txtMaKH.Text, dNgaylap.EditValue)
             LoadPhieu()
             cmdMoi.Focus()
         End If
@@ -273,7 +260,7 @@ Public Class frmPhieuthuNo
         Dim rp As New rpPhieuThuNo
         rp.lblDonvi.Text = ts_tendonvi
         rp.lblDiachi.Text = ts_diachidonvi
-        Dim kh As DataTable = ChaySql("SELECT tenkh, diachi FROM dbo.tbl_khachhang WHERE makh=@p0", txtMaKH.Text)
+        Dim kh As DataTable = kn.ChaySql("SELECT tenkh, diachi FROM dbo.tbl_khachhang WHERE makh=@p0", txtMaKH.Text)
         rp.lblKhachHang.Text = "Khách hàng: " & If(kh.Rows.Count > 0, kh.Rows(0)(0) & " (Địa chỉ: " & kh.Rows(0)(1) & ")", "")
         rp.lblNgayin.Text = "Ngày " & Now.Date.Day & " tháng " & Now.Date.Month & " năm " & Now.Date.Year
         rp.lblSophieu.Text = "Số: " & txtSophieu.Text

@@ -24,13 +24,7 @@ Public Class frmSaoLuu
                 Dim cmdx As New SqlCommand("backup database [" & Replace(databasename, "]", "]]") & "] to disk='" & Replace(pathSaoluu.Text, "'", "''") & "\" & str & ".bak'", concon)
                 cmdx.ExecuteNonQuery()
             End Using
-            Using cn As SqlConnection = kn.GetConnect()
-                cn.Open()
-                Dim cmd As New SqlCommand("insert into tbl_nhatky values(@ngay,N'Sao lưu dữ liệu',@noidung)", cn)
-                cmd.Parameters.AddWithValue("@ngay", kn.FortmatNgayMMDDYYHHMMSS(Date.Now))
-                cmd.Parameters.AddWithValue("@noidung", pathSaoluu.Text)
-                cmd.ExecuteNonQuery()
-            End Using
+            kn.ChaySql("insert into tbl_nhatky values(@p0,N'Sao lưu dữ liệu',@p1)", kn.FortmatNgayMMDDYYHHMMSS(Date.Now), pathSaoluu.Text)
             MsgBox("Sao lưu dữ liệu thành công")
         Catch ex As Exception
             MsgBox("Lỗi trong quá trình sao lưu dữ liệu: " & ex.Message)

@@ -102,10 +102,8 @@ Public Class frmTamtinhLai
 
     Private Sub txtMakhT_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMakhT.Leave
         If txtMakhT.Text <> "" And txtMakhT.Text <> makhcu Then
-            Dim da As New SqlDataAdapter("SELECT makh, tenkh FROM dbo.tbl_khachhang where makh=@makh", connectstring)
-            da.SelectCommand.Parameters.AddWithValue("@makh", txtMakhT.Text)
-            Dim t As New DataTable
-            da.Fill(t)
+            Dim kn As New ClassKetnoi
+            Dim t As DataTable = kn.ChaySql("SELECT makh, tenkh FROM dbo.tbl_khachhang where makh=@p0", txtMakhT.Text)
             If t.Rows.Count > 0 Then
                 txtMakhT.Text = t.Rows(0)(0)
                 txtTenKHT.Text = t.Rows(0)(1)
