@@ -61,7 +61,7 @@ Public Class ClassKetnoi
         Try
             ' The connection string is stored before the open is attempted, so GetConnect uses it
             ' even when this check returns False.
-            ModuleBien.connectstring = "Data Source=" + svname + ";Initial Catalog=" + dtbasename + ";integrated security=SSPI;Max Pool Size=1000;Min Pool Size=10;User ID=" + us + ";Password=" + pas + ""
+            ModuleBien.connectstring = "Data Source=" + svname + ";Initial Catalog=" + dtbasename + ";Max Pool Size=1000;Min Pool Size=10;User ID=" + us + ";Password=" + pas + ""
             cn = New SqlClient.SqlConnection(ModuleBien.connectstring)
             cn.Open()
             CheckConnect = True
@@ -110,9 +110,12 @@ Public Class ClassKetnoi
         cn = GetConnect()
         cn.Open()
         cmd = New SqlClient.SqlCommand(sql, cn)
-        cmd.ExecuteNonQuery()
-        cmd.Dispose()
-        cn.Dispose()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cmd.Dispose()
+            cn.Dispose()
+        End Try
     End Sub
     Public Function ExeCuteScalar(ByVal sql As String) As String
         Dim cn As SqlClient.SqlConnection
@@ -121,9 +124,13 @@ Public Class ClassKetnoi
         cn = GetConnect()
         cn.Open()
         cmd = New SqlClient.SqlCommand(sql, cn)
-        s = cmd.ExecuteScalar
-        cmd.Dispose()
-        cn.Dispose()
+        Try
+            ' Convert.ToString gives "" for a database null, where CStr would throw.
+            s = Convert.ToString(cmd.ExecuteScalar)
+        Finally
+            cmd.Dispose()
+            cn.Dispose()
+        End Try
         ExeCuteScalar = s
     End Function
     Public Function ExeCuteReader(ByVal sql As String) As SqlClient.SqlDataReader

@@ -129,10 +129,11 @@ Public Class frmMain
             Application.DoEvents()
             ' No default database is opened, because the BACKUP statement names the database
             ' itself.
-            Dim concon As New SqlClient.SqlConnection("Server=" & servername & ";" & "Database='';User Id=" & taikhoankn & ";Password=" & matkhaukn)
-            concon.Open()
-            Dim cmdx As New SqlClient.SqlCommand(que, concon)
-            cmdx.ExecuteNonQuery()
+            Using concon As New SqlClient.SqlConnection("Server=" & servername & ";" & "Database='';User Id=" & taikhoankn & ";Password=" & matkhaukn)
+                concon.Open()
+                Dim cmdx As New SqlClient.SqlCommand(que, concon)
+                cmdx.ExecuteNonQuery()
+            End Using
             Dim kn As New ClassKetnoi
             ' The log row is only written after the backup command succeeds. A failed backup jumps
             ' to Catch and leaves no entry.

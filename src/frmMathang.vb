@@ -284,9 +284,8 @@ Public Class frmMathang
             rd.Close()
             ' The values are positional, so they must follow the column order of tbl_mathang:
             ' code, name, unit, price.
-            mysql = "insert into tbl_mathang values(N'" & Replace(txtMaMH.Text, "'", "''") & "',N'" & Replace(txtTenMH.Text, "'", "''") & "',N'" & Replace(txtDVT.Text, "'", "''") & "',N'" _
-            & txtGiaban.EditValue & "')"
-            cls.ExeCuteNonquery(mysql)
+            mysql = "insert into tbl_mathang values(N'" & Replace(txtMaMH.Text, "'", "''") & "',N'" & Replace(txtTenMH.Text, "'", "''") & "',N'" & Replace(txtDVT.Text, "'", "''") & "',@p0)"
+            cls.ChaySql(mysql, txtGiaban.EditValue)
             ' tbl_nhatky takes three positional values: time, action, details. The log row is
             ' written only after the change succeeds.
             mysql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Thêm mới mặt hàng',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
@@ -302,10 +301,10 @@ Public Class frmMathang
 
         End If
         If sua = True Then
-            mysql = "update tbl_mathang set tenmh=N'" & Replace(txtTenMH.Text, "'", "''") & "',dvt=N'" & Replace(txtDVT.Text, "'", "''") & "',giaban=N'" & txtGiaban.EditValue _
-            & "' where mamh=N'" & Replace(txtMaMH.Text, "'", "''") & "'"
+            mysql = "update tbl_mathang set tenmh=N'" & Replace(txtTenMH.Text, "'", "''") & "',dvt=N'" & Replace(txtDVT.Text, "'", "''") & "',giaban=@p0" _
+            & " where mamh=N'" & Replace(txtMaMH.Text, "'", "''") & "'"
 
-            cls.ExeCuteNonquery(mysql)
+            cls.ChaySql(mysql, txtGiaban.EditValue)
             mysql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Cập nhật thông tin mặt hàng',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
             cls.ExeCuteNonquery(mysql)
             LoadMatHang()

@@ -48,11 +48,12 @@ Partial Public Class frmPhieuGiaodich
                 If (dTungay.Text = "" And dDenngay.Text = "") Then
                     Query = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], tienhoi as [Tiền hỏi], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.ngaytinhlai AS [Ngày tính lãi], nolai as [Nợ lãi], p.ghichu as [Ghi chú], p.trangthai as [TT] FROM dbo.tbl_phieuhoi AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= @makh and " & mystate & " ORDER BY [Ngày lập] DESC"
                 ElseIf dTungay.EditValue > dDenngay.EditValue Then
+                    frmFlash.Close()
                     MsgBox("Từ ngày đến ngày không hợp lệ")
                     dTungay.Focus()
                     Return
                 Else
-                    Query = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], tienhoi as [Tiền hỏi], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.ngaytinhlai AS [Ngày tính lãi], nolai as [Nợ lãi], p.ghichu as [Ghi chú], p.trangthai as [TT] FROM dbo.tbl_phieuhoi AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= @makh and " & mystate & " and (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & clskn.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & clskn.FortmatNgayMMDDYY(dDenngay.EditValue) & "') ORDER BY [Ngày lập] DESC"
+                    Query = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], tienhoi as [Tiền hỏi], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.ngaytinhlai AS [Ngày tính lãi], nolai as [Nợ lãi], p.ghichu as [Ghi chú], p.trangthai as [TT] FROM dbo.tbl_phieuhoi AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= @makh and " & mystate & " and (CONVERT(date, p.ngaylap) >= N'" & clskn.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(date, p.ngaylap) <= N'" & clskn.FortmatNgayMMDDYY(dDenngay.EditValue) & "') ORDER BY [Ngày lập] DESC"
                 End If
             End If
         Else
@@ -64,11 +65,12 @@ Partial Public Class frmPhieuGiaodich
                     ' keeps the SQL valid.
                     Query = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], tienhoi as [Tiền hỏi], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.ngaytinhlai AS [Ngày tính lãi], nolai as [Nợ lãi], p.ghichu as [Ghi chú], p.trangthai as [TT] FROM dbo.tbl_phieuhoi AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where " & mystate & "ORDER BY [Ngày lập] DESC"
                 ElseIf dTungay.EditValue > dDenngay.EditValue Then
+                    frmFlash.Close()
                     MsgBox("Từ ngày đến ngày không hợp lệ")
                     dTungay.Focus()
                     Return
                 Else
-                    Query = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], tienhoi as [Tiền hỏi], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.ngaytinhlai AS [Ngày tính lãi], nolai as [Nợ lãi], p.ghichu as [Ghi chú], p.trangthai as [TT] FROM dbo.tbl_phieuhoi AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & clskn.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & clskn.FortmatNgayMMDDYY(dDenngay.EditValue) & "') and " & mystate & " ORDER BY [Ngày lập] DESC"
+                    Query = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], tienhoi as [Tiền hỏi], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.ngaytinhlai AS [Ngày tính lãi], nolai as [Nợ lãi], p.ghichu as [Ghi chú], p.trangthai as [TT] FROM dbo.tbl_phieuhoi AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(date, p.ngaylap) >= N'" & clskn.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(date, p.ngaylap) <= N'" & clskn.FortmatNgayMMDDYY(dDenngay.EditValue) & "') and " & mystate & " ORDER BY [Ngày lập] DESC"
                 End If
             End If
         End If

@@ -64,8 +64,8 @@ Partial Public Class frmPhieuGiaodich
                 Exit Sub
             End If
             hh.Close()
-            sql = "insert into tbl_giaodichtienhoi values(N'" & Replace(txtSophieu.Text, "'", "''") & "','" & ketnoi.FortmatNgayMMDDYYHHMMSS(dNgayLap.EditValue) & "','" & ketnoi.FortmatNgayMMDDYY(dNgaytinh.EditValue) & "'," & nogoc & "," & laisuat & "," & tragoc & "," & tralai & "," & nolai & ",N'" & Replace(txtSophieuhoi.Text, "'", "''") & "')"
-            ketnoi.ExeCuteNonquery(sql)
+            sql = "insert into tbl_giaodichtienhoi values(N'" & Replace(txtSophieu.Text, "'", "''") & "','" & ketnoi.FortmatNgayMMDDYYHHMMSS(dNgayLap.EditValue) & "','" & ketnoi.FortmatNgayMMDDYY(dNgaytinh.EditValue) & "',@p0,@p1,@p2,@p3,@p4,N'" & Replace(txtSophieuhoi.Text, "'", "''") & "')"
+            ketnoi.ChaySql(sql, nogoc, laisuat, tragoc, tralai, nolai)
             Dim trangthai As Integer
             If tragoc - nogoc = 0 And nolai = 0 Then
                 trangthai = 1
@@ -84,8 +84,8 @@ Partial Public Class frmPhieuGiaodich
             cmdMoi.Focus()
         End If
         If sua Then
-            sql = "update tbl_giaodichtienhoi set ngaylap='" & ketnoi.FortmatNgayMMDDYYHHMMSS(dNgayLap.EditValue) & "',ngaytinhlai='" & ketnoi.FortmatNgayMMDDYY(dNgaytinh.EditValue) & "',laisuat=" & laisuat & ",tragoc=" & tragoc & ",tralai=" & tralai & ",nolai=" & nolai & " where sophieu='" & Replace(txtSophieu.Text, "'", "''") & "'"
-            ketnoi.ExeCuteNonquery(sql)
+            sql = "update tbl_giaodichtienhoi set ngaylap='" & ketnoi.FortmatNgayMMDDYYHHMMSS(dNgayLap.EditValue) & "',ngaytinhlai='" & ketnoi.FortmatNgayMMDDYY(dNgaytinh.EditValue) & "',laisuat=@p0,tragoc=@p1,tralai=@p2,nolai=@p3 where sophieu='" & Replace(txtSophieu.Text, "'", "''") & "'"
+            ketnoi.ChaySql(sql, laisuat, tragoc, tralai, nolai)
             Dim trangthai As Integer
             If tragoc - tragocsua - nogoc = 0 And nolai = 0 Then
                 trangthai = 1

@@ -62,6 +62,7 @@ Partial Public Class frmPhieuGiaodich
                 nogocsua = CDbl(txtNogocHoi.EditValue)
                 nolaisua = CDbl(txtNolai.EditValue)
                 tragocsua = CDbl(txtTragoc.EditValue)
+                tra = CDbl(txtTralai.EditValue)
 
                 ' strcapnhatmoi is a form field, so this description of the deleted slip outlives
                 ' the handler.

@@ -27,8 +27,8 @@ Partial Public Class frmPhieubanhang
         Else
             trangthai = 1
         End If
-        ' The log text opens a bracket here. The item list is appended inside it, and the new-slip
-        ' branch closes it.
+        ' The log text opens a bracket here. The item list is appended inside it, and each branch
+        ' closes it.
         strcapnhatmoi = "Số phiếu: " & txtSophieu.Text & "; Ngày lập: " & dNgaylap.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & FormatNumber(tongtien, 0) & "; Nợ củ: " & FormatNumber(nocu, 0) & ": Đã trả: " & FormatNumber(datra, 0) & "; Còn nợ" & FormatNumber(conno, 0) & "; Khách hàng: " & txtTenKH.Text & "; Trạng thái: " & trangthai & " [ "
         If moi = True Then
             Dim dr1, dr2, dr3 As SqlClient.SqlDataReader
@@ -169,6 +169,7 @@ Partial Public Class frmPhieubanhang
                 clsketnoi.ExeCuteNonquery(strsql)
                 strcapnhatmoi &= " Mã MH: " & mats & "; Số lượng: " & soluon & "; Đơn giá: " & dongia & "; Thành tiền: " & tongtien
             Next
+            strcapnhatmoi &= " ]"
             strsql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Cập nhật thông tin phiếu bán hàng/trả hàng',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
             clsketnoi.ExeCuteNonquery(strsql)
             LoadPhieu()

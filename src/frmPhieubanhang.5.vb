@@ -66,7 +66,7 @@ Partial Public Class frmPhieubanhang
         sqlDataSource1.Queries.Add(customSqlQuery1)
 
         rp.DataSource = sqlDataSource1
-        rp.FilterString = GridView1.FilterPanelText
+        rp.FilterString = GridView2.ActiveFilterString
         ' This must equal the query's Name set above, or the report finds no rows to bind to.
         rp.DataMember = "CustomSqlQuery"
         ' The document is built here, before the viewer gets it, so the viewer shows finished
@@ -143,7 +143,7 @@ Partial Public Class frmPhieubanhang
                         Exit Sub
                     End If
                     TieuDe = "Từ ngày: " & dTungay.Text & " đến ngày: " & dDenngay.Text
-                    sqls = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ] FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= N'" & Replace(txtMakhT.Text, "'", "''") & "' and (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & f.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & f.FortmatNgayMMDDYY(dDenngay.EditValue) & "') ORDER BY [Ngày lập]"
+                    sqls = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ] FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= N'" & Replace(txtMakhT.Text, "'", "''") & "' and (CONVERT(date, p.ngaylap) >= N'" & f.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(date, p.ngaylap) <= N'" & f.FortmatNgayMMDDYY(dDenngay.EditValue) & "') ORDER BY [Ngày lập]"
                 End If
             End If
         Else
@@ -162,7 +162,7 @@ Partial Public Class frmPhieubanhang
                         Exit Sub
                     End If
                     TieuDe = "Từ ngày: " & dTungay.Text & " đến ngày: " & dDenngay.Text
-                    sqls = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ] FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & f.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & f.FortmatNgayMMDDYY(dDenngay.EditValue) & "') ORDER BY [Ngày lập]"
+                    sqls = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ] FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(date, p.ngaylap) >= N'" & f.FortmatNgayMMDDYY(dTungay.EditValue) & "') and (CONVERT(date, p.ngaylap) <= N'" & f.FortmatNgayMMDDYY(dDenngay.EditValue) & "') ORDER BY [Ngày lập]"
                 End If
             End If
         End If
@@ -192,7 +192,7 @@ Partial Public Class frmPhieubanhang
         sqlDataSource1.Queries.Add(customSqlQuery1)
         rp.DataSource = sqlDataSource1
 
-        rp.FilterString = GridView1.FilterPanelText
+        rp.FilterString = GridView1.ActiveFilterString
         rp.DataMember = "CustomSqlQuery"
         rp.CreateDocument()
         'Hien thi bao cao

@@ -157,11 +157,11 @@ Public Class frmThongkeBanhang
                     dTungay.Focus()
                     Exit Sub
                 End If
-                ' Style 101 turns ngaylap into date-only text before the comparison, so the time
-                ' of day is ignored at both ends of the range.
+                ' CONVERT to date drops the time of day before the comparison, so it is ignored at
+                ' both ends of the range.
                 sql = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ], trangthai as [TT] " & _
-                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= N'" & txtMakhT.Text.Replace("'", "''") & "'" & strhtt & " and (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & _
-                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập] DESC"
+                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= N'" & txtMakhT.Text.Replace("'", "''") & "'" & strhtt & " and (CONVERT(date, p.ngaylap) >= N'" & _
+                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(date, p.ngaylap) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập] DESC"
             End If
         Else
             If dTungay.Text = "" And dDenngay.Text = "" Then
@@ -177,8 +177,8 @@ Public Class frmThongkeBanhang
                     Exit Sub
                 End If
                 sql = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ], trangthai as [TT] " & _
-                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & _
-                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "')" & strhtt & " and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập] DESC"
+                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(date, p.ngaylap) >= N'" & _
+                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "')" & strhtt & " and (CONVERT(date, p.ngaylap) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập] DESC"
             End If
         End If
 
@@ -300,8 +300,8 @@ Public Class frmThongkeBanhang
                 ' mask.
                 strngay = "Từ ngày: " & dTungay.Text & " đến ngày: " & dDenngay.Text
                 sql = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ] " & _
-                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= N'" & txtMakhT.Text.Replace("'", "''") & "'" & strhtt & " and (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & _
-                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập]"
+                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where p.makh= N'" & txtMakhT.Text.Replace("'", "''") & "'" & strhtt & " and (CONVERT(date, p.ngaylap) >= N'" & _
+                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(date, p.ngaylap) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập]"
             End If
         Else
             If dTungay.Text = "" And dDenngay.Text = "" Then
@@ -317,8 +317,8 @@ Public Class frmThongkeBanhang
                 End If
                 strngay = "Từ ngày: " & dTungay.Text & " đến ngày: " & dDenngay.Text
                 sql = "SELECT p.sophieu AS [Số phiếu], p.ngaylap AS [Ngày lập], kh.makh AS [Mã KH], kh.tenkh AS [Khách hàng], p.httt AS [Hình thức], tongtien as [Tổng tiền], p.nocu as [Nợ củ], p.datra as [Đã trả], p.conno as [Còn nợ] " & _
-                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(nvarchar(10), p.ngaylap, 101) >= N'" & _
-                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "')" & strhtt & " and (CONVERT(nvarchar(10), p.ngaylap, 101) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập]"
+                                      "FROM dbo.tbl_phieubanhang AS p INNER JOIN dbo.tbl_khachhang AS kh ON p.makh = kh.makh where (CONVERT(date, p.ngaylap) >= N'" & _
+                                       ketnoi.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "')" & strhtt & " and (CONVERT(date, p.ngaylap) <= N'" & ketnoi.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày lập]"
             End If
         End If
         
@@ -346,7 +346,7 @@ Public Class frmThongkeBanhang
         f1.Sql = sql
         ds.Queries.Add(f1)
         rp.DataSource = ds
-        rp.FilterString = GridView1.FilterPanelText
+        rp.FilterString = GridView1.ActiveFilterString
         ' This must match f1.Name, or the report has no rows to bind to.
         rp.DataMember = "CustomSqlQuery"
         rp.CreateDocument()

@@ -144,11 +144,10 @@ Public Class frmThongkeCongno
                 dTungay.Focus()
                 Exit Sub
             End If
-            ' Both sides are compared as text in the mm/dd/yyyy layout of style 101, so
-            ' FortmatNgayMMDDYY has to produce exactly that layout. Style 101 drops the time, so
-            ' the end date counts as a whole day. For example, a row at 15:30 on the end date
-            ' still matches.
-            sql2 = "SELECT ngayps AS [Ngày PS], psno AS [Nợ mới], truno AS [Trừ nợ], nocu AS [Nợ củ], datra AS [Đã trả], conno AS [Còn nợ] FROM dbo.tbl_congnoban WHERE (makh = N'" & txtMakhT.Text.Replace("'", "''") & "') and (CONVERT(nvarchar(10), ngayps, 101) >= N'" & kn2.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(nvarchar(10), ngayps, 101) <= N'" & kn2.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày PS]"
+            ' Both sides are compared as dates; FortmatNgayMMDDYY gives the mm/dd/yyyy layout the
+            ' server reads. CONVERT to date drops the time, so the end date counts as a whole day.
+            ' For example, a row at 15:30 on the end date still matches.
+            sql2 = "SELECT ngayps AS [Ngày PS], psno AS [Nợ mới], truno AS [Trừ nợ], nocu AS [Nợ củ], datra AS [Đã trả], conno AS [Còn nợ] FROM dbo.tbl_congnoban WHERE (makh = N'" & txtMakhT.Text.Replace("'", "''") & "') and (CONVERT(date, ngayps) >= N'" & kn2.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(date, ngayps) <= N'" & kn2.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày PS]"
         End If
 
         dt_adapter = New SqlDataAdapter(sql2, connectstring)
@@ -261,7 +260,7 @@ Public Class frmThongkeCongno
                     Exit Sub
                 End If
                 condition = "Từ ngày: " & dTungay.Text & " đến ngày: " & dDenngay.Text
-                sql = "SELECT ngayps AS [Ngày PS], psno AS [Nợ mới], truno AS [Trừ nợ], nocu AS [Nợ củ], datra AS [Đã trả], conno AS [Còn nợ] FROM dbo.tbl_congnoban WHERE (makh = N'" & txtMakhT.Text.Replace("'", "''") & "') and (CONVERT(nvarchar(10), ngayps, 101) >= N'" & kn.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(nvarchar(10), ngayps, 101) <= N'" & kn.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày PS]"
+                sql = "SELECT ngayps AS [Ngày PS], psno AS [Nợ mới], truno AS [Trừ nợ], nocu AS [Nợ củ], datra AS [Đã trả], conno AS [Còn nợ] FROM dbo.tbl_congnoban WHERE (makh = N'" & txtMakhT.Text.Replace("'", "''") & "') and (CONVERT(date, ngayps) >= N'" & kn.FortmatNgayMMDDYY(CDate(dTungay.EditValue)) & "') and (CONVERT(date, ngayps) <= N'" & kn.FortmatNgayMMDDYY(CDate(dDenngay.EditValue)) & "') ORDER BY [Ngày PS]"
             End If
 
             Dim report As New rpTKCongno()
@@ -286,7 +285,7 @@ Public Class frmThongkeCongno
             SqlQuery1.Sql = sql
             SqlDataSource.Queries.Add(SqlQuery1)
             report.DataSource = SqlDataSource
-            report.FilterString = GridView1.FilterPanelText
+            report.FilterString = GridView1.ActiveFilterString
 
             report.DataMember = "CustomSqlQuery"
             ' The document is built before the viewer opens. The flash form stays open until the

@@ -427,7 +427,7 @@ Partial Class rpPhieuBanhang
         Me.lblNomoi.Name = "lblNomoi"
         Me.lblNomoi.StylePriority.UseTextAlignment = False
         XrSummary2.FormatString = "{0:n0}"
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.lblNomoi.Summary = XrSummary2
         Me.lblNomoi.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         Me.lblNomoi.Weight = 1.0401600851524004R

@@ -174,8 +174,21 @@ Public Class LoanTests
                    f.txtLaisuat.EditValue = 2
                    ' P1 carried 20,000 (loan B's P3, between P1 and P2, carried 70,000): 20,000 + 10,000,000 × 2%/30 × 10 − 20,000.
                    Assert.Equal(10000000.0 * 2 / 100 / 30 * 10, CDbl(f.txtTralai.EditValue), 4)
-                   f.cmdLuu.PerformClick()
+                   ' Saved under Vietnamese regional settings, whose decimal separator is a comma.
+                   Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
+                   Try
+                       f.cmdLuu.PerformClick()
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = culture
+                   End Try
                    Assert.Equal("Sửa thành công", Ui.LastMessage())
+                   ' A range across the year end lists loan B (01/01/2026), not A (01/02/2026).
+                   f.dTungay.EditValue = #12/15/2025#
+                   f.dDenngay.EditValue = #1/1/2026#
+                   f.cmdXem.PerformClick()
+                   Assert.Equal(1, f.GridView1.RowCount)
+                   Assert.Equal("B", f.txtSophieuhoi.Text)
                    f.Close()
                End Sub)
         Dim p = Db.Rows("select laisuat, tralai from tbl_giaodichtienhoi where sophieu=N'P2'").Rows(0)

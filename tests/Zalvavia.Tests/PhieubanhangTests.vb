@@ -201,6 +201,11 @@ Public Class PhieubanhangTests
         SeedSlip("B", #1/10/2026 9:00:00 AM#, "KH2")
         SeedSlip("C", #2/5/2026 9:00:00 AM#, "KH1")
         SeedSlip("D", #1/20/2025 9:00:00 AM#, "KH2")
+        Dim ds As New List(Of String)
+        Ui.WhenShown(Of frmIn)(Sub(p)
+                                   ds.AddRange(CType(p.DocumentViewer1.DocumentSource, XtraReport).Pages.SelectMany(Function(g) g.Texts))
+                                   p.Close()
+                               End Sub)
         Ui.Run(Sub()
                    Dim f = Open()
                    Assert.Equal(0, f.GridView1.RowCount)
@@ -209,6 +214,10 @@ Public Class PhieubanhangTests
                    f.dDenngay.EditValue = #1/31/2026#
                    f.cmdXem.PerformClick()
                    Assert.Equal("B A", String.Join(" ", Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) f.GridView1.GetRowCellValue(i, "Số phiếu"))))
+                   f.cmdInDS.PerformClick()
+                   Assert.Contains("A", ds)
+                   Assert.Contains("B", ds)
+                   Assert.DoesNotContain("C", ds)
                    Nhap(f.txtMakhT, "KH2", f.cmdXem)
                    Assert.Equal("Bình", f.txtTenKHT.Text)
                    f.cmdXem.PerformClick()
@@ -222,6 +231,10 @@ Public Class PhieubanhangTests
     Public Sub SlipAndListArePrintedWithTheirLinesAndTotals()
         Seed()
         SeedSlip("P1", Today.AddSeconds(1), "KH1")
+        ' 38 more lines of MH1 run the slip onto a second page; its new debt sums them all.
+        For i = 3 To 40
+            Db.Exec("insert into tbl_ctphieuban values(N'P1',N'MH1',1,5000,5000," & i & ")")
+        Next
         Dim phieu As New List(Of String), ds As New List(Of String)
         Ui.WhenShown(Of frmIn)(Sub(p)
                                    phieu.AddRange(CType(p.DocumentViewer1.DocumentSource, XtraReport).Pages.SelectMany(Function(g) g.Texts))
@@ -240,7 +253,7 @@ Public Class PhieubanhangTests
         Assert.Contains("PHIẾU BÁN HÀNG", phieu)
         Assert.Contains("Bút", phieu)
         Assert.Contains("Vở", phieu)
-        Assert.Contains("22,000", phieu)
+        Assert.Contains("212,000", phieu)
         Assert.Contains("117,000", phieu)
         Assert.Contains("P1", ds)
         Assert.Contains("An", ds)

@@ -5,9 +5,10 @@ Public Class StatisticsTests
         Db.Exec("insert into tbl_khachhang values(N'KH001',N'Bình',N'Huế',N'',''),(N'KH002',N'An',N'Vinh',N'','')")
         Db.Exec("insert into tbl_phieubanhang values(N'00001','03/10/2026 09:00:00',N'Công nợ',100000,0,40000,60000,N'KH001',0)," &
                 "(N'00002','03/12/2026 10:00:00',N'Tiền mặt',-20000,60000,0,40000,N'KH001',1)," &
-                "(N'00003','04/05/2026 11:00:00',N'Tiền mặt',50000,0,50000,0,N'KH002',0)")
+                "(N'00003','04/05/2026 11:00:00',N'Tiền mặt',50000,0,50000,0,N'KH002',0)," &
+                "(N'00004','03/20/2025 09:00:00',N'Tiền mặt',30000,0,30000,0,N'KH001',0)")
         Db.Exec("insert into tbl_congnoban values('03/10/2026 09:00:00',N'KH001',100000,0,0,40000,60000)," &
-                "('03/12/2026 10:00:00',N'KH001',0,20000,60000,0,40000)")
+                "('03/12/2026 10:00:00',N'KH001',0,20000,60000,0,40000),('03/05/2025 09:00:00',N'KH001',50000,0,0,50000,0)")
     End Sub
 
     Private Shared Function Printed(Of T As DevExpress.XtraReports.UI.XtraReport)() As List(Of String)
@@ -81,10 +82,15 @@ Public Class StatisticsTests
                    f.cmdXem.PerformClick()
                    Assert.Equal(2, f.GridView1.RowCount)
                    Assert.Equal(40000D, CDec(f.GridView1.GetRowCellValue(1, "Còn nợ")))
+                   ' Enough rows for a second page: the footer totals count every page.
+                   For i = 1 To 60
+                       Db.Exec("insert into tbl_congnoban values('03/20/2026 09:00:" & Format(i Mod 60, "00") & "',N'KH001',1000,0,0,0,0)")
+                   Next
                    Dim texts = Printed(Of rpTKCongno)()
                    f.cmdInDS.PerformClick()
                    Assert.Contains("Khách hàng: Bình", texts)
                    Assert.Contains("100,000", texts)
+                   Assert.Contains("160,000", texts)
                    f.txtMakhT.Text = ""
                    f.cmdInDS.PerformClick()
                    Assert.Equal("Chưa chọn khách hàng", Ui.LastMessage())

@@ -10,11 +10,15 @@ Public Class SystemTests
                    f.txtDatabase.Text = good & "_missing"
                    f.cmdLuu.PerformClick()
                    Assert.True(f.Visible)
+                   f.txtDatabase.Text = good
+                   f.txtMatkhau.Text = "sai"
+                   f.cmdLuu.PerformClick()
+                   Assert.True(f.Visible)
                    f.Close()
                End Sub)
         Kn.CheckConnect(servername, databasename, taikhoankn, matkhaukn) ' the failed test left its connection string
         Assert.Equal(good, databasename)
-        Assert.StartsWith("Không kết nối được dữ liệu", Ui.LastMessage())
+        Assert.Equal(2, Ui.Messages.Where(Function(m) m.StartsWith("Không kết nối được dữ liệu")).Count())
     End Sub
 
     <Fact>

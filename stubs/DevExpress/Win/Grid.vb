@@ -393,10 +393,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             FilterTextChanged(Nothing, EventArgs.Empty)
         End Sub
 
-        ''' <summary>The column filters as criteria text, e.g. Contains([Tên khách hàng], 'an').</summary>
-        Public ReadOnly Property FilterPanelText As String
+        ''' <summary>The column filters as criteria text on the field names, e.g. Contains([Tên khách hàng], 'an').</summary>
+        Public ReadOnly Property ActiveFilterString As String
             Get
                 Return String.Join(" And ", Columns.Where(Function(c) c.FilterBox.Text <> "").Select(Function(c) "Contains([" & c.FieldName & "], '" & c.FilterBox.Text.Replace("'", "''") & "')"))
+            End Get
+        End Property
+
+        ''' <summary>The filter panel's display text: as ActiveFilterString, with the column captions.</summary>
+        Public ReadOnly Property FilterPanelText As String
+            Get
+                Return String.Join(" And ", Columns.Where(Function(c) c.FilterBox.Text <> "").Select(Function(c) "Contains([" & c.Caption & "], '" & c.FilterBox.Text & "')"))
             End Get
         End Property
 
