@@ -1,8 +1,6 @@
 # Starts what the program needs on this machine; use it as: source scripts/services.sh
 #  - PostgreSQL 15 (Debian cluster 15/main), service account postgres/postgres, SQL login sa/sa (a superuser role);
 #  - the SQL Server stand-in (stubs/SqlServer) on 127.0.0.1:1433, log in /tmp/sqlserver.log;
-#  - the Windows account for integrated security (NTLM): ZALVAVIA\tester/tester in /tmp/ntlm_user, exported
-#    as NTLM_USER_FILE (needs Debian's gss-ntlmssp);
 #  - the program's database Zalvavia, made from src/Database.sql when missing.
 ROOT=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 pgq() { runuser -u postgres -- psql -Atqc "$1"; }
@@ -19,8 +17,5 @@ if ! listening; then
   nohup "$SQLSERVER" >/tmp/sqlserver.log 2>&1 &
   for _ in $(seq 60); do listening && break; sleep 0.5; done
 fi
-echo 'ZALVAVIA:tester:tester' >/tmp/ntlm_user
-export NTLM_USER_FILE=/tmp/ntlm_user
 [ "$(pgq "SELECT 1 FROM pg_database WHERE datname='Zalvavia'")" = 1 ] ||
   "$SQLSERVER" --script "$ROOT/src/Database.sql" --database Zalvavia || { pgq 'DROP DATABASE IF EXISTS "Zalvavia"'; return 1; }
-echo "export NTLM_USER_FILE=$NTLM_USER_FILE"

@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the program with what it needs: PostgreSQL and the SQL Server stand-in (with the database),
-# the NTLM account file for Windows authentication, MONO_IOMAP=all and a display.
+# MONO_IOMAP=all and a display.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 source scripts/services.sh

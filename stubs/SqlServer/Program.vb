@@ -1,14 +1,13 @@
 ' Stand-in for SQL Server: a small SQL Server replacement for this program's tests and runs. It speaks TDS 7.4 to
-' Mono's System.Data.SqlClient (no TLS; SQL logins, and Windows logins through NTLM in SPNEGO) and hands the work
-' to PostgreSQL 15 through Npgsql, one PostgreSQL connection per client connection. T-SQL goes through
-' Translator.Translate; BACKUP DATABASE and RESTORE DATABASE become pg_dump and pg_restore.
+' Mono's System.Data.SqlClient (no TLS; SQL logins) and hands the work to PostgreSQL 15 through Npgsql, one
+' PostgreSQL connection per client connection. T-SQL goes through Translator.Translate; BACKUP DATABASE and RESTORE DATABASE become pg_dump and pg_restore.
 ' Agreed with the Translator: every database made here has a schema dbo and a case-insensitive ICU collation named
 ' "ci" (public.ci); every session runs with datestyle 'ISO, MDY' and search_path dbo,public.
 '
 '   SqlServer [--port 1433] [--pg "<Npgsql connection string of the service account, without Database>"]
 '   SqlServer --script <file.sql> --database <name> [--pg ...]      (runs a T-SQL script, batches split by GO)
 ' The service account may also come from the environment variable ZALVAVIA_PG. SQL logins connect to PostgreSQL
-' as themselves; Windows logins and BACKUP/RESTORE/scripts use the service account.
+' as themselves; BACKUP/RESTORE and scripts use the service account.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text.RegularExpressions

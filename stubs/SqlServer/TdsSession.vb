@@ -4,7 +4,6 @@ Imports System.Globalization
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Numerics
-Imports System.Security.Cryptography
 Imports System.Text
 Imports System.Text.RegularExpressions
 Imports Npgsql
@@ -102,22 +101,11 @@ Public Class TdsSession
 
     Function Login(d As Byte()) As Boolean
         Dim field = Function(off As Integer) Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, off), 2 * BitConverter.ToUInt16(d, off + 2))
-        Dim user = field(40), database = field(68), password As String = Nothing
+        Dim user = field(40), database = field(68)
         packetSize = If(BitConverter.ToInt32(d, 8) = 0, 4096, BitConverter.ToInt32(d, 8))
-        If (d(25) And &H80) <> 0 Then
-            ' Windows login: NTLM in SPNEGO, answered with a challenge; the account maps to the service account.
-            Dim tok = Spnego(Challenge(d.Skip(BitConverter.ToUInt16(d, 78)).Take(BitConverter.ToUInt16(d, 80)).ToArray()))
-            w.Write(CByte(&HED)) : w.Write(CUShort(tok.Length)) : w.Write(tok) : Send()
-            Dim type, status As Byte
-            Dim auth = ReadMessage(type, status)
-            If type <> &H11 Then Return False
-            user = NtlmUser(auth)
-        Else
-            Dim pw = d.Skip(BitConverter.ToUInt16(d, 44)).Take(2 * BitConverter.ToUInt16(d, 46)).Select(Function(b) CByte((((b Xor &HA5) << 4) Or ((b Xor &HA5) >> 4)) And 255)).ToArray()
-            password = Encoding.Unicode.GetString(pw)
-        End If
-        Dim pgUser = If(password Is Nothing, Nothing, user)
-        reopen = Function() OpenPg(database, pgUser, password)
+        Dim pw = d.Skip(BitConverter.ToUInt16(d, 44)).Take(2 * BitConverter.ToUInt16(d, 46)).Select(Function(b) CByte((((b Xor &HA5) << 4) Or ((b Xor &HA5) >> 4)) And 255)).ToArray()
+        Dim password = Encoding.Unicode.GetString(pw)
+        reopen = Function() OpenPg(database, user, password)
         Try
             pg = reopen()
         Catch ex As Exception
@@ -138,46 +126,6 @@ Public Class TdsSession
         w.Write(New Byte() {&H74, 0, 0, 4}) : BVarChar(ServerName) : w.Write(New Byte() {16, 0, 7, &HD0})
         Done(0, 0) : Send()
         Return True
-    End Function
-
-    Shared Function NtlmAt(msg As Byte()) As Integer
-        Return msg.AsSpan().IndexOf(Encoding.ASCII.GetBytes("NTLMSSP" & vbNullChar))
-    End Function
-
-    ' NTLM CHALLENGE answering the client's NEGOTIATE: its flags without OEM, plus TARGET_INFO and TARGET_TYPE_DOMAIN.
-    Shared Function Challenge(negotiate As Byte()) As Byte()
-        Dim flags = (BitConverter.ToUInt32(negotiate, NtlmAt(negotiate) + 12) And Not 2UI) Or &H810000UI
-        Dim domain = Encoding.Unicode.GetBytes("WORKGROUP"), host = Encoding.Unicode.GetBytes(Environment.MachineName.ToUpperInvariant())
-        Dim info As New MemoryStream(), iw As New BinaryWriter(info)
-        iw.Write(CUShort(2)) : iw.Write(CUShort(domain.Length)) : iw.Write(domain)
-        iw.Write(CUShort(1)) : iw.Write(CUShort(host.Length)) : iw.Write(host)
-        iw.Write(0I)
-        Dim ms As New MemoryStream(), m As New BinaryWriter(ms)
-        m.Write(Encoding.ASCII.GetBytes("NTLMSSP" & vbNullChar)) : m.Write(2I)
-        m.Write(CUShort(domain.Length)) : m.Write(CUShort(domain.Length)) : m.Write(56I)
-        m.Write(flags) : m.Write(RandomNumberGenerator.GetBytes(8)) : m.Write(0L)
-        m.Write(CUShort(info.Length)) : m.Write(CUShort(info.Length)) : m.Write(56I + domain.Length)
-        m.Write(New Byte() {10, 0, &H63, &H45, 0, 0, 0, 15})
-        m.Write(domain) : m.Write(info.ToArray())
-        Return ms.ToArray()
-    End Function
-
-    Shared Function Der(tag As Byte, content As Byte()) As Byte()
-        Dim n = content.Length
-        Dim len = If(n < 128, New Byte() {n}, If(n < 256, New Byte() {&H81, n}, New Byte() {&H82, n >> 8, n And 255}))
-        Return New Byte() {tag}.Concat(len).Concat(content).ToArray()
-    End Function
-
-    ' SPNEGO NegTokenResp: accept-incomplete, mechanism NTLMSSP, the NTLM token.
-    Shared Function Spnego(ntlm As Byte()) As Byte()
-        Return Der(&HA1, Der(&H30, Der(&HA0, New Byte() {&HA, 1, 1}).Concat(Der(&HA1, New Byte() {6, 10, &H2B, 6, 1, 4, 1, &H82, &H37, 2, 2, 10})).Concat(Der(&HA2, Der(4, ntlm))).ToArray()))
-    End Function
-
-    ' DOMAIN\user from the NTLM AUTHENTICATE message.
-    Shared Function NtlmUser(auth As Byte()) As String
-        Dim i = NtlmAt(auth)
-        Dim field = Function(off As Integer) Encoding.Unicode.GetString(auth, i + BitConverter.ToInt32(auth, i + off + 4), BitConverter.ToUInt16(auth, i + off))
-        Return field(28) & "\" & field(36)
     End Function
 
     ' ---- requests ----
