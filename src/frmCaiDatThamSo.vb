@@ -240,7 +240,7 @@ Public Class frmCaiDatThamSo
     ''' <summary>
     ''' SetFont runs before LoadDulieu, so the fields are filled after the fonts are applied.
     ''' </summary>
-    Private Sub frmCauhinhThamso_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCaiDatThamSo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         LoadDulieu()
     End Sub

@@ -240,7 +240,7 @@ Partial Public Class frmPhieuGiaodich
         End If
     End Sub
 
-    Private Sub frmPhieubanhang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPhieuGiaodich_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         ' Checking this before the first LoadPhieu makes the opening list show only today's slips.
         chkNgayHT.Checked = True

@@ -134,7 +134,7 @@ Public Class frmTangpham
     ''' every GetRowCellValue call on this form, so renaming an alias means changing those calls
     ''' too.
     ''' </summary>
-    Private Sub LoadMatHang()
+    Private Sub LoadTangpham()
 
         nhanflash = "Đang nạp dữ liệu..."
         frmFlash.Show()
@@ -181,19 +181,19 @@ Public Class frmTangpham
     Dim sua As Boolean
     Dim indext As Integer
     Dim strcapnhatmoi As String
-    Private Sub frmMathang_FormClosing(ByVal sender As Object, _
+    Private Sub frmTangpham_FormClosing(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Clearing the pick flag means the next opening is plain maintenance unless the caller
         ' sets bienchonloai again.
         bienchonloai = ""
     End Sub
-    Private Sub frmMathang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmTangpham_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         SetFont()
         moi = False
         sua = False
         MoText(False)
         MoButton(True, False, False, False, False, False)
-        LoadMatHang()
+        LoadTangpham()
         ' In pick mode the cursor lands in the filter cell of the name column with its editor
         ' open, so the user can type to search at once.
         If bienchonloai <> "" Then
@@ -267,7 +267,7 @@ Public Class frmTangpham
             chuoi_sql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Thêm mới tặng phẩm',N'" & SqlText(strcapnhatmoi) & "')"
             ketnoi.ExeCuteNonquery(chuoi_sql)
 
-            LoadMatHang()
+            LoadTangpham()
             MsgBox("Lưu thành công")
             MoText(False)
             MoButton(True, False, False, True, True, True)
@@ -283,7 +283,7 @@ Public Class frmTangpham
             chuoi_sql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Cập nhật thông tin tặng phẩm',N'" & SqlText(strcapnhatmoi) & "')"
             ketnoi.ExeCuteNonquery(chuoi_sql)
 
-            LoadMatHang()
+            LoadTangpham()
             MsgBox("Sửa thành công")
             MoText(False)
             MoButton(True, False, False, True, True, True)
@@ -437,12 +437,12 @@ Public Class frmTangpham
             MoButton(True, False, False, True, True, True)
         End If
     End Sub
-    Private Sub txtMaMH_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMaTP.KeyDown
+    Private Sub txtMaTP_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMaTP.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtTenTP.Focus()
         End If
     End Sub
-    Private Sub txtTenMH_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTenTP.KeyDown
+    Private Sub txtTenTP_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTenTP.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtDVT.Focus()
         ElseIf e.KeyCode = Keys.Left And txtTenTP.SelectionStart <= 0 Then

@@ -239,7 +239,7 @@ Public Class frmThongkeBanhang
         Application.DoEvents()
     End Sub
 
-    Private Sub frmPhieubanhang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmThongkeBanhang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         dTungay.EditValue = Now
         ' The default range runs from today to the same day next month. The first load then lists

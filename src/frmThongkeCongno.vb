@@ -205,7 +205,7 @@ Public Class frmThongkeCongno
     ''' The range defaults to today through one month ahead. LoadPhieu runs here before any customer
     ''' is picked, with the customer filter on an empty code.
     ''' </summary>
-    Private Sub frmPhieubanhang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmThongkeCongno_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         dTungay.EditValue = Date.Now
         dDenngay.EditValue = DateAdd(DateInterval.Month, 1, Now())
