@@ -232,9 +232,9 @@ Partial Public Class frmPhieuGiaodich
         doc.Close()
 
         'Tạo database
-        Dim connectionString As New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters(servername, databasename, taikhoankn, matkhaukn, DevExpress.DataAccess.ConnectionParameters.MsSqlAuthorizationType.SqlServer)
+        Dim connectionParameters As New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters(servername, databasename, taikhoankn, matkhaukn, DevExpress.DataAccess.ConnectionParameters.MsSqlAuthorizationType.SqlServer)
 
-        Dim ds = New DevExpress.DataAccess.Sql.SqlDataSource(connectionString)
+        Dim ds = New DevExpress.DataAccess.Sql.SqlDataSource(connectionParameters)
         Dim query = New DevExpress.DataAccess.Sql.CustomSqlQuery()
         query.Name = "CustomSqlQuery"
         ' chuoi still holds the single-slip query from above, so the report shows only that slip.

@@ -289,18 +289,18 @@ Partial Public Class frmPhieuGiaodich
         If txtMakhT.Text <> "" Then
             If txtMakhT.Text <> makhcu Then
                 Dim ketnoi As New ClassKetnoi
-                Dim cnn As SqlDataReader
+                Dim doc As SqlDataReader
                 ' Quotes are doubled so the code stays inside the SQL literal. The N prefix keeps
                 ' Unicode codes intact.
                 Dim Strsql = "SELECT makh, tenkh FROM dbo.tbl_khachhang where makh=N'" & txtMakhT.Text.Replace("'", "''") & "'"
-                cnn = ketnoi.ExeCuteReader(Strsql)
-                If cnn.Read Then
+                doc = ketnoi.ExeCuteReader(Strsql)
+                If doc.Read Then
                     ' Replaces the typed code with the stored one and fills in the customer name.
-                    txtMakhT.Text = cnn.GetString(0)
-                    txtTenKHT.Text = cnn.GetString(1)
-                    cnn.Close()
+                    txtMakhT.Text = doc.GetString(0)
+                    txtTenKHT.Text = doc.GetString(1)
+                    doc.Close()
                 Else
-                    cnn.Close()
+                    doc.Close()
                     MsgBox("Không tìm thấy khách hàng có mã số: " & txtMakhT.Text)
                     ' Clearing the code also clears the name through TextChanged, and focus
                     ' returns so a valid code can be entered.
@@ -319,29 +319,29 @@ Partial Public Class frmPhieuGiaodich
     '---------------------------------------------------------------
     Private Function LoadNogoc(ByVal sophieu As String) As Double
         Dim ketnoi As New ClassKetnoi
-        Dim cnn As SqlDataReader
+        Dim doc As SqlDataReader
         Dim st As String = "select sum(tragoc) from tbl_giaodichtienhoi where sophieuhoi=N'" & sophieu.Replace("'", "''") & "' group by sophieuhoi"
-        cnn = ketnoi.ExeCuteReader(st)
+        doc = ketnoi.ExeCuteReader(st)
         Dim tientra As Double
         ' With no transactions, GROUP BY returns no row, so nothing has been repaid and the full
         ' loan amount remains.
-        If cnn.Read Then
-            tientra = cnn.GetValue(0)
-            cnn.Close()
+        If doc.Read Then
+            tientra = doc.GetValue(0)
+            doc.Close()
         Else
             tientra = 0
-            cnn.Close()
+            doc.Close()
         End If
         Dim tienhoi As Double
         st = "select tienhoi from tbl_phieuhoi where sophieu=N'" & sophieu.Replace("'", "''") & "'"
-        cnn = ketnoi.ExeCuteReader(st)
+        doc = ketnoi.ExeCuteReader(st)
         ' If the slip itself is missing, the loan amount counts as 0.
-        If cnn.Read Then
-            tienhoi = cnn.GetValue(0)
-            cnn.Close()
+        If doc.Read Then
+            tienhoi = doc.GetValue(0)
+            doc.Close()
         Else
             tienhoi = 0
-            cnn.Close()
+            doc.Close()
         End If
         Dim nogoc As Double
         nogoc = tienhoi - tientra
@@ -350,30 +350,30 @@ Partial Public Class frmPhieuGiaodich
     '-------------------------------------------------------------------
     Private Function LoadNolai(ByVal sophieu As String) As Double
         Dim ketnoi As New ClassKetnoi
-        Dim cnn As SqlDataReader
+        Dim doc As SqlDataReader
         Dim st As String = "select top 1 nolai from tbl_giaodichtienhoi where sophieuhoi=N'" & sophieu.Replace("'", "''") & "' order by ngaylap DESC"
-        cnn = ketnoi.ExeCuteReader(st)
-        If cnn.Read Then
-            LoadNolai = cnn.GetValue(0)
-            cnn.Close()
+        doc = ketnoi.ExeCuteReader(st)
+        If doc.Read Then
+            LoadNolai = doc.GetValue(0)
+            doc.Close()
         Else
             LoadNolai = 0
-            cnn.Close()
+            doc.Close()
         End If
     End Function
 
 
     Private Function LoadNolaiS(ByVal sophieu As String) As Double
         Dim ketnoi As New ClassKetnoi
-        Dim cnn As SqlDataReader
+        Dim doc As SqlDataReader
         Dim st As String = "select top 1 nolai from tbl_giaodichtienhoi where sophieuhoi=N'" & sophieu.Replace("'", "''") & "' and ngaylap<'" & ketnoi.FortmatNgayMMDDYYHHMMSS(CDate(dNgayLap.EditValue)) & "' order by ngaylap DESC"
-        cnn = ketnoi.ExeCuteReader(st)
-        If cnn.Read Then
-            LoadNolaiS = cnn.GetValue(0)
-            cnn.Close()
+        doc = ketnoi.ExeCuteReader(st)
+        If doc.Read Then
+            LoadNolaiS = doc.GetValue(0)
+            doc.Close()
         Else
             LoadNolaiS = 0
-            cnn.Close()
+            doc.Close()
         End If
     End Function
 

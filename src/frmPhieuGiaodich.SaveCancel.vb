@@ -56,14 +56,14 @@ Partial Public Class frmPhieuGiaodich
         If moi Then
             ' kiểm tra có phiếu đóng lãi tồn tại sau phiếu bạn thêm k
             sql = "SELECT sophieu FROM dbo.tbl_giaodichtienhoi WHERE (sophieuhoi=N'" + Replace(txtSophieuhoi.Text, "'", "''") + "') and (ngaylap >= '" + ketnoi.FortmatNgayMMDDYYHHMMSS(dNgayLap.EditValue) + "')"
-            Dim hh As SqlClient.SqlDataReader = ketnoi.ExeCuteReader(sql)
-            If hh.Read Then
+            Dim doc As SqlClient.SqlDataReader = ketnoi.ExeCuteReader(sql)
+            If doc.Read Then
                 MsgBox("Không thể thêm phiếu đóng lãi có ngày giờ lập phiếu < ngày giờ của phiếu sau cùng đang tồn tại")
                 dNgayLap.Focus()
-                hh.Close()
+                doc.Close()
                 Exit Sub
             End If
-            hh.Close()
+            doc.Close()
             sql = "insert into tbl_giaodichtienhoi values(N'" & Replace(txtSophieu.Text, "'", "''") & "','" & ketnoi.FortmatNgayMMDDYYHHMMSS(dNgayLap.EditValue) & "','" & ketnoi.FortmatNgayMMDDYY(dNgaytinh.EditValue) & "',@p0,@p1,@p2,@p3,@p4,N'" & Replace(txtSophieuhoi.Text, "'", "''") & "')"
             ketnoi.ChaySql(sql, nogoc, laisuat, tragoc, tralai, nolai)
             Dim trangthai As Integer

@@ -369,7 +369,7 @@ Partial Public Class frmPhieubanhang
     Public Function ngaythaotac() As String
         Dim ngay As String
         Dim thang As String
-        Dim nam As String
+        Dim kq As String
         ' Values below 10 get a leading zero so each part keeps a fixed width.
         If DateTime.Now.Day < 10 Then
             ngay = "0" & DateTime.Now.Day
@@ -381,24 +381,24 @@ Partial Public Class frmPhieubanhang
         Else
             thang = DateTime.Now.Month
         End If
-        nam = thang & "/" & ngay & "/" & DateTime.Now.Year
+        kq = thang & "/" & ngay & "/" & DateTime.Now.Year
         ' DateTime.Hour runs 0 to 23, so the result uses 24-hour time.
         If DateTime.Now.Hour < 10 Then
-            nam = nam & " 0" & DateTime.Now.Hour
+            kq = kq & " 0" & DateTime.Now.Hour
         Else
-            nam = nam & " " & DateTime.Now.Hour
+            kq = kq & " " & DateTime.Now.Hour
         End If
         If DateTime.Now.Minute < 10 Then
-            nam = nam & ":0" & DateTime.Now.Minute
+            kq = kq & ":0" & DateTime.Now.Minute
         Else
-            nam = nam & ":" & DateTime.Now.Minute
+            kq = kq & ":" & DateTime.Now.Minute
         End If
         If DateTime.Now.Second < 10 Then
-            nam = nam & ":0" & DateTime.Now.Second
+            kq = kq & ":0" & DateTime.Now.Second
         Else
-            nam = nam & ":" & DateTime.Now.Second
+            kq = kq & ":" & DateTime.Now.Second
         End If
-        Return nam
+        Return kq
     End Function
 
 End Class

@@ -95,16 +95,16 @@ Partial Public Class frmPhieubanhang
             End If
             'lưu chi tiết
             For i = 0 To GridView2.RowCount - 1
-                Dim mats As String = GridView2.GetRowCellValue(i, "Mã MH")
+                Dim mamh As String = GridView2.GetRowCellValue(i, "Mã MH")
                 soluon = GridView2.GetRowCellValue(i, "SL")
                 dongia = GridView2.GetRowCellValue(i, "Đơn giá")
                 ' tongtien is reused for each line total, so the slip total is gone after this
                 ' loop. The header inserts must stay before it.
                 tongtien = GridView2.GetRowCellValue(i, "Thành tiền")
                 ' (i + 1) stores a 1-based line order that follows the grid row order.
-                strsql = "insert into tbl_ctphieuban values(N'" & Replace(txtSophieu.Text, "'", "''") & "',N'" & Replace(mats, "'", "''") & "'," & soluon & "," & dongia & "," & tongtien & "," & (i + 1) & ")"
+                strsql = "insert into tbl_ctphieuban values(N'" & Replace(txtSophieu.Text, "'", "''") & "',N'" & Replace(mamh, "'", "''") & "'," & soluon & "," & dongia & "," & tongtien & "," & (i + 1) & ")"
                 clsketnoi.ExeCuteNonquery(strsql)
-                strcapnhatmoi &= " Mã MH: " & mats & "; Số lượng: " & soluon & "; Đơn giá: " & dongia & "; Thành tiền: " & tongtien
+                strcapnhatmoi &= " Mã MH: " & mamh & "; Số lượng: " & soluon & "; Đơn giá: " & dongia & "; Thành tiền: " & tongtien
             Next
             strcapnhatmoi &= " ]"
 
@@ -161,13 +161,13 @@ Partial Public Class frmPhieubanhang
             clsketnoi.ExeCuteNonquery(strsql)
             'sửa CHI TIẾT
             For i = 0 To GridView2.RowCount - 1
-                Dim mats As String = GridView2.GetRowCellValue(i, "Mã MH")
+                Dim mamh As String = GridView2.GetRowCellValue(i, "Mã MH")
                 soluon = GridView2.GetRowCellValue(i, "SL")
                 dongia = GridView2.GetRowCellValue(i, "Đơn giá")
                 tongtien = GridView2.GetRowCellValue(i, "Thành tiền")
-                strsql = "insert into tbl_ctphieuban values(N'" & Replace(txtSophieu.Text, "'", "''") & "',N'" & Replace(mats, "'", "''") & "'," & soluon & "," & dongia & "," & tongtien & "," & (i + 1) & ")"
+                strsql = "insert into tbl_ctphieuban values(N'" & Replace(txtSophieu.Text, "'", "''") & "',N'" & Replace(mamh, "'", "''") & "'," & soluon & "," & dongia & "," & tongtien & "," & (i + 1) & ")"
                 clsketnoi.ExeCuteNonquery(strsql)
-                strcapnhatmoi &= " Mã MH: " & mats & "; Số lượng: " & soluon & "; Đơn giá: " & dongia & "; Thành tiền: " & tongtien
+                strcapnhatmoi &= " Mã MH: " & mamh & "; Số lượng: " & soluon & "; Đơn giá: " & dongia & "; Thành tiền: " & tongtien
             Next
             strcapnhatmoi &= " ]"
             strsql = "insert into tbl_nhatky values('" & ngaythaotac() & "',N'Cập nhật thông tin phiếu bán hàng/trả hàng',N'" & Replace(strcapnhatmoi, "'", "''") & "')"

@@ -142,7 +142,7 @@ Public Class frmTangpham
 
         Dim dt_sql As String = "select matp as [Mã TP], tentp as [Tên tặng phẩm], dvt as [ĐVT] from tbl_tangpham order by tentp"
         dt_adapter = New SqlDataAdapter(dt_sql, connectstring)
-        dt_table = New DataTable("tbl_mathang")
+        dt_table = New DataTable("tbl_tangpham")
         dt_adapter.Fill(dt_table)
         dt_view = New DataView(dt_table)
         gv1.DataSource = dt_view

@@ -229,9 +229,9 @@ Public Class frmThongkeBanhang
 
         ' A memo editor lets the date and customer name wrap, because the view sets RowAutoHeight.
         ' One repository item is shared by both columns.
-        Dim rpmeno As New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
-        GridView1.Columns(1).ColumnEdit = rpmeno
-        GridView1.Columns(3).ColumnEdit = rpmeno
+        Dim rpmemo As New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
+        GridView1.Columns(1).ColumnEdit = rpmemo
+        GridView1.Columns(3).ColumnEdit = rpmemo
 
         GridView1.BestFitColumns()
 
@@ -340,14 +340,14 @@ Public Class frmThongkeBanhang
         ' reuse connectstring.
         Dim conn_params As New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters(servername, databasename, taikhoankn, matkhaukn, DevExpress.DataAccess.ConnectionParameters.MsSqlAuthorizationType.SqlServer)
         Dim ds As New DevExpress.DataAccess.Sql.SqlDataSource(conn_params)
-        Dim f1 As New DevExpress.DataAccess.Sql.CustomSqlQuery
+        Dim customSqlQuery1 As New DevExpress.DataAccess.Sql.CustomSqlQuery
 
-        f1.Name = "CustomSqlQuery"
-        f1.Sql = sql
-        ds.Queries.Add(f1)
+        customSqlQuery1.Name = "CustomSqlQuery"
+        customSqlQuery1.Sql = sql
+        ds.Queries.Add(customSqlQuery1)
         rp.DataSource = ds
         rp.FilterString = GridView1.ActiveFilterString
-        ' This must match f1.Name, or the report has no rows to bind to.
+        ' This must match customSqlQuery1.Name, or the report has no rows to bind to.
         rp.DataMember = "CustomSqlQuery"
         rp.CreateDocument()
 

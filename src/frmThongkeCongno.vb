@@ -151,7 +151,7 @@ Public Class frmThongkeCongno
         End If
 
         dt_adapter = New SqlDataAdapter(sql2, connectstring)
-        dt_table = New DataTable("tbl_phieubanhang")
+        dt_table = New DataTable("tbl_congnoban")
         dt_adapter.Fill(dt_table)
         dt_view = New DataView(dt_table)
         gv1.DataSource = dt_view
