@@ -32,10 +32,10 @@ Public Class ClassKetnoi
             ReadConnect = False
             Exit Function
         End If
-        ModuleBien.servername = lines(0).ToString()
-        ModuleBien.databasename = lines(1).ToString()
-        ModuleBien.taikhoankn = lines(2).ToString()
-        ModuleBien.matkhaukn = lines(3).ToString()
+        ModuleBien.servername = lines(0)
+        ModuleBien.databasename = lines(1)
+        ModuleBien.taikhoankn = lines(2)
+        ModuleBien.matkhaukn = lines(3)
         Return True
     End Function
 
@@ -213,8 +213,7 @@ Public Class ClassKetnoi
         For i = 1 To lennum - Len(Trim(Str(r)))
             s = s + "0"
         Next
-        Dim now = DateTime.Now.Date
-        s = Right(CStr(now.Year), 2) & s & Trim(Str(r))
+        s = Right(CStr(DateTime.Now.Year), 2) & s & Trim(Str(r))
         NextIdN = s
     End Function
     ''' <summary>

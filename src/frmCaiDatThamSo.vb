@@ -81,7 +81,6 @@ Public Class frmCaiDatThamSo
     ''' field. Only the name, address and phone are required.
     ''' </summary>
     Public Function kiemtratextRong() As Boolean
-        Dim obj As New ClassKetnoi
         If txtTenDV.Text = "" Then
             MsgBox("Vui lòng nhập tên đơn vị")
             txtTenDV.Focus()

@@ -202,7 +202,7 @@ Public Class frmMathang
         LoadMatHang()
         If bienchonloai <> "" Then
             If GridView1.RowCount > 0 Then
-                GridView1.FocusedRowHandle = -999997
+                GridView1.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle
                 GridView1.FocusedColumn = GridView1.Columns("Tên mặt hàng")
                 GridView1.ShowEditor()
             Else

@@ -42,7 +42,7 @@ Partial Public Class frmPhieuGiaodich
         Else
             Dim ketnoi As New ClassKetnoi
             Dim chuoi As String
-            Dim nogocsua, tragocsua, tra As Double
+            Dim tragocsua, tra As Double
             Dim nolaisua As Double
             Dim trangthai As Integer
             Dim doc As SqlDataReader
@@ -59,7 +59,6 @@ Partial Public Class frmPhieuGiaodich
             End If
             If MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa phiếu đống lãi này không?", MsgBoxStyle.YesNo) Then
 
-                nogocsua = CDbl(txtNogocHoi.EditValue)
                 nolaisua = CDbl(txtNolai.EditValue)
                 tragocsua = CDbl(txtTragoc.EditValue)
                 tra = CDbl(txtTralai.EditValue)
@@ -276,11 +275,9 @@ Partial Public Class frmPhieuGiaodich
         Else
             dTungay.Enabled = True
             dDenngay.Enabled = True
-            Dim tungay As Date
             ' Gives the first day of the current month. On the 17th, it adds -16 days and lands on
             ' the 1st.
-            tungay = DateAdd("d", -Now.Date.Day + 1, Now.Date)
-            dTungay.EditValue = tungay
+            dTungay.EditValue = DateAdd("d", -Now.Date.Day + 1, Now.Date)
             dDenngay.EditValue = Now.Date
         End If
     End Sub

@@ -343,9 +343,7 @@ Partial Public Class frmPhieuGiaodich
             tienhoi = 0
             doc.Close()
         End If
-        Dim nogoc As Double
-        nogoc = tienhoi - tientra
-        Return nogoc
+        Return tienhoi - tientra
     End Function
     '-------------------------------------------------------------------
     Private Function LoadNolai(ByVal sophieu As String) As Double

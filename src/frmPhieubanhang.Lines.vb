@@ -2,7 +2,6 @@ Partial Public Class frmPhieubanhang
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        Dim a As Integer
         ' When cmdUpdate has switched to edit mode, this button's caption is "Lưu" and it saves
         ' the edited line. Otherwise it deletes the selected line.
         If cmdDelete.Text = "Lưu" Then
@@ -30,7 +29,6 @@ Partial Public Class frmPhieubanhang
                 txtDongia.Focus()
                 Exit Sub
             End If
-            a = Val(txtSL.EditValue)
             ' Grid columns are addressed by position: 3, 4 and 5 receive txtDongia, txtSL and
             ' txtThanhtien. Reordering the grid columns would write values into the wrong cells.
             GridView2.SetRowCellValue(indextct, GridView2.Columns(3), Val(txtDongia.EditValue))

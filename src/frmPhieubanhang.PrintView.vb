@@ -103,8 +103,7 @@ Partial Public Class frmPhieubanhang
             dDenngay.Enabled = True
             ' Adding 1 minus today's day number lands on the first day of this month: on the 17th
             ' it adds -16 days. The range then runs from the 1st to today.
-            Dim d As Date = DateAdd("d", 0 - Now.Date.Day + 1, Now.Date)
-            dTungay.EditValue = d
+            dTungay.EditValue = DateAdd("d", 0 - Now.Date.Day + 1, Now.Date)
             dDenngay.EditValue = Now.Date
         End If
     End Sub

@@ -459,11 +459,11 @@ Public Class frmTangpham
     Private Sub cmdChon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChon.Click
         If txtMaTP.Text = "" Then
             MsgBox("Không có dữ liệu chọn")
-        Else : Dim huyloai As String = bienchonloai
+        Else
             ' Only the "phieutangpham" caller is served. It gets the code and name through
             ' maloaichon and tenloaichon. Any other pick flag leaves the form open and sets
             ' nothing.
-            If huyloai = "phieutangpham" Then
+            If bienchonloai = "phieutangpham" Then
                 maloaichon = txtMaTP.Text
                 tenloaichon = txtTenTP.Text
                 Me.Close()
