@@ -151,7 +151,7 @@ Public Module Translator
                     sb.Append("COALESCE")
                 ElseIf nx < b AndAlso t(nx).Text = "(" AndAlso (u = "CONVERT" OrElse u = "LEN" OrElse u = "PATINDEX") Then
                     i = Match(nx)
-                    sb.Append(Call1(u, nx, i))
+                    sb.Append(FunctionCall(u, nx, i))
                 Else
                     sb.Append(x.Text)
                 End If
@@ -179,7 +179,7 @@ Public Module Translator
         End Function
 
         ' CONVERT, LEN or PATINDEX with its argument list between tokens o and c.
-        Private Function Call1(u As String, o As Integer, c As Integer) As String
+        Private Function FunctionCall(u As String, o As Integer, c As Integer) As String
             Dim args As New List(Of String), st = o + 1, d = 0, first = Sig(o + 1)
             For k = o + 1 To c
                 If t(k).Text = "(" AndAlso t(k).Kind = "p"c Then d += 1
